@@ -1,0 +1,77 @@
+Namespace EzPlot7._9
+Partial Class frmOptionConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel60 As System.Windows.Forms.Panel
+    Friend WithEvents nTORQAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Label56 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents Label48 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents Panel52 As System.Windows.Forms.Panel
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents Label58 As System.Windows.Forms.Label
+    Friend WithEvents Panel61 As System.Windows.Forms.Panel
+    Friend WithEvents btnReset2 As System.Windows.Forms.Button
+    Friend WithEvents Label59 As System.Windows.Forms.Label
+    Friend WithEvents Label60 As System.Windows.Forms.Label
+    Friend WithEvents Panel62 As System.Windows.Forms.Panel
+    Friend WithEvents btnReset3 As System.Windows.Forms.Button
+    Friend WithEvents Label61 As System.Windows.Forms.Label
+    Friend WithEvents Label62 As System.Windows.Forms.Label
+    Friend WithEvents Panel63 As System.Windows.Forms.Panel
+    Friend WithEvents btnReset4 As System.Windows.Forms.Button
+    Friend WithEvents Label63 As System.Windows.Forms.Label
+    Friend WithEvents Label64 As System.Windows.Forms.Label
+    Friend WithEvents sCHTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents sEGTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents rCHTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents rEGTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lCHTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents lEGTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Button113 As System.Windows.Forms.Button
+    Friend WithEvents Button112 As System.Windows.Forms.Button
+    Friend WithEvents txtMin4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMax4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMin3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMax3 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMin2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMax2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMin1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtMax1 As System.Windows.Forms.TextBox
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents sLineWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents tLineWidth As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnClearAllT As System.Windows.Forms.Button
+    Friend WithEvents btnSOSel As System.Windows.Forms.Button
+    Friend WithEvents btnTLSel As System.Windows.Forms.Button
+    Friend WithEvents btnTRSel As System.Windows.Forms.Button
+    Friend WithEvents btTOSel As System.Windows.Forms.Button
+    Friend WithEvents tabpage1 As System.Windows.Forms.TabPage
+    Friend WithEvents btnSEGTSel As System.Windows.Forms.Button
+    Friend WithEvents Label65 As System.Windows.Forms.Label
+    Friend WithEvents btnReset1 As System.Windows.Forms.Button
+    Friend WithEvents cbC9 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbC8 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbC7 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbC6 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbC5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbC4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbC3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbC2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbC1 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbE9 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbE8 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbE7 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbE6 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbE5 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbE4 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbE3 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbE2 As System.Windows.Forms.CheckBox
+    Friend WithEvents cbTORQ As System.Windows.Forms.CheckBox
+    Friend WithEvents cbNP As System.Windows.Forms.CheckBox
+    Friend WithEvents cbNG As System.Windows.Forms.CheckBox
+    Friend WithEvents cbITT As System.Windows.Forms.CheckBox
+    Friend WithEvents cbBAT2 As System.Windows.Forms.CheckBox
+End Class
+End Namespace

@@ -1,0 +1,87 @@
+Namespace EzPlot7._9
+Partial Class frmOptionConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents Panel67 As System.Windows.Forms.Panel
+    Friend WithEvents Panel68 As System.Windows.Forms.Panel
+    Friend WithEvents Panel69 As System.Windows.Forms.Panel
+    Friend WithEvents Panel70 As System.Windows.Forms.Panel
+    Friend WithEvents Panel71 As System.Windows.Forms.Panel
+    Friend WithEvents Panel72 As System.Windows.Forms.Panel
+    Friend WithEvents Panel73 As System.Windows.Forms.Panel
+    Friend WithEvents Panel74 As System.Windows.Forms.Panel
+    Friend WithEvents Panel75 As System.Windows.Forms.Panel
+    Friend WithEvents Panel76 As System.Windows.Forms.Panel
+    Friend WithEvents Panel77 As System.Windows.Forms.Panel
+    Friend WithEvents Panel78 As System.Windows.Forms.Panel
+    Friend WithEvents Panel79 As System.Windows.Forms.Panel
+    Friend WithEvents Panel80 As System.Windows.Forms.Panel
+    Friend WithEvents Panel81 As System.Windows.Forms.Panel
+    Friend WithEvents Panel83 As System.Windows.Forms.Panel
+    Friend WithEvents Panel84 As System.Windows.Forms.Panel
+    Friend WithEvents Panel85 As System.Windows.Forms.Panel
+    Friend WithEvents Panel86 As System.Windows.Forms.Panel
+    Friend WithEvents Panel87 As System.Windows.Forms.Panel
+    Friend WithEvents Panel88 As System.Windows.Forms.Panel
+    Friend WithEvents Panel89 As System.Windows.Forms.Panel
+    Friend WithEvents Panel90 As System.Windows.Forms.Panel
+    Friend WithEvents Panel91 As System.Windows.Forms.Panel
+    Friend WithEvents Panel82 As System.Windows.Forms.Panel
+    Friend WithEvents Panel92 As System.Windows.Forms.Panel
+    Friend WithEvents Panel93 As System.Windows.Forms.Panel
+    Friend WithEvents Panel94 As System.Windows.Forms.Panel
+    Friend WithEvents cbLFF2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLFF2 As System.Windows.Forms.Button
+    Friend WithEvents cbLFL3 As System.Windows.Forms.CheckBox
+    Friend WithEvents nTLFLAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbTLFL As System.Windows.Forms.CheckBox
+    Friend WithEvents btnTLFL As System.Windows.Forms.Button
+    Friend WithEvents nLFF2Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents nLFL2Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLFL2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLFL2 As System.Windows.Forms.Button
+    Friend WithEvents nLFL3Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents btnLFL3 As System.Windows.Forms.Button
+    Friend WithEvents cbRUSD As System.Windows.Forms.CheckBox
+    Friend WithEvents Button107 As System.Windows.Forms.Button
+    Friend WithEvents cbLITT As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLITT As System.Windows.Forms.Button
+    Friend WithEvents nLTRQAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLTRQ As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLTRQ As System.Windows.Forms.Button
+    Friend WithEvents nLNPAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLNP As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLNP As System.Windows.Forms.Button
+    Friend WithEvents nLNGAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLNG As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLNG As System.Windows.Forms.Button
+    Friend WithEvents nLHPAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLHP As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLHP As System.Windows.Forms.Button
+    Friend WithEvents nLFPAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLFP As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLFP As System.Windows.Forms.Button
+    Friend WithEvents nLIATAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLIAT As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLIAT As System.Windows.Forms.Button
+    Friend WithEvents nLOILPAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLOILP As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLOILP As System.Windows.Forms.Button
+    Friend WithEvents cbRFL3 As System.Windows.Forms.CheckBox
+    Friend WithEvents nRFL2Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbRFL2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnRFL2 As System.Windows.Forms.Button
+    Friend WithEvents nTRFLAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbTRFL As System.Windows.Forms.CheckBox
+    Friend WithEvents btnTRFL As System.Windows.Forms.Button
+    Friend WithEvents nRFF2Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbRFF2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnRFF2 As System.Windows.Forms.Button
+    Friend WithEvents nLHYD2Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLHYD2 As System.Windows.Forms.CheckBox
+    Friend WithEvents btnLHYD2 As System.Windows.Forms.Button
+    Friend WithEvents nLHYDAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents cbLHYD As System.Windows.Forms.CheckBox
+
+End Class
+End Namespace

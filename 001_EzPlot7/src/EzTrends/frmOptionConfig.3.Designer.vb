@@ -1,0 +1,74 @@
+Namespace EzTrends
+Partial Class frmOptionConfig
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents cbTBAT As System.Windows.Forms.CheckBox
+    Friend WithEvents Button106 As System.Windows.Forms.Button
+    Friend WithEvents cbRDIF As System.Windows.Forms.CheckBox
+    Friend WithEvents Button108 As System.Windows.Forms.Button
+    Friend WithEvents cbRRPM As System.Windows.Forms.CheckBox
+    Friend WithEvents Button109 As System.Windows.Forms.Button
+    Friend WithEvents cbRMAP As System.Windows.Forms.CheckBox
+    Friend WithEvents Button110 As System.Windows.Forms.Button
+    Friend WithEvents cbRFF As System.Windows.Forms.CheckBox
+    Friend WithEvents Button111 As System.Windows.Forms.Button
+    Friend WithEvents cbROILT As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRCDT As System.Windows.Forms.CheckBox
+    Friend WithEvents cbRCLD As System.Windows.Forms.CheckBox
+    Friend WithEvents Button114 As System.Windows.Forms.Button
+    Friend WithEvents cbRT2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button115 As System.Windows.Forms.Button
+    Friend WithEvents cbRT1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button116 As System.Windows.Forms.Button
+    Friend WithEvents cbLUSD As System.Windows.Forms.CheckBox
+    Friend WithEvents Button117 As System.Windows.Forms.Button
+    Friend WithEvents cbLDIF As System.Windows.Forms.CheckBox
+    Friend WithEvents Button118 As System.Windows.Forms.Button
+    Friend WithEvents cbLRPM As System.Windows.Forms.CheckBox
+    Friend WithEvents Button119 As System.Windows.Forms.Button
+    Friend WithEvents cbLMAP As System.Windows.Forms.CheckBox
+    Friend WithEvents Button120 As System.Windows.Forms.Button
+    Friend WithEvents cbLFF As System.Windows.Forms.CheckBox
+    Friend WithEvents Button121 As System.Windows.Forms.Button
+    Friend WithEvents cbLCDT As System.Windows.Forms.CheckBox
+    Friend WithEvents Button122 As System.Windows.Forms.Button
+    Friend WithEvents cbLOILT As System.Windows.Forms.CheckBox
+    Friend WithEvents Button123 As System.Windows.Forms.Button
+    Friend WithEvents cbLCLD As System.Windows.Forms.CheckBox
+    Friend WithEvents Button124 As System.Windows.Forms.Button
+    Friend WithEvents cbLT2 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button125 As System.Windows.Forms.Button
+    Friend WithEvents cbLT1 As System.Windows.Forms.CheckBox
+    Friend WithEvents Button126 As System.Windows.Forms.Button
+    Friend WithEvents Panel12 As System.Windows.Forms.Panel
+    Friend WithEvents nLT1Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel13 As System.Windows.Forms.Panel
+    Friend WithEvents nLT2Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel14 As System.Windows.Forms.Panel
+    Friend WithEvents nLCLDAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel15 As System.Windows.Forms.Panel
+    Friend WithEvents nLOILTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel16 As System.Windows.Forms.Panel
+    Friend WithEvents nLCDTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel17 As System.Windows.Forms.Panel
+    Friend WithEvents nLFFAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents nLMAPAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel19 As System.Windows.Forms.Panel
+    Friend WithEvents nLRPMAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Friend WithEvents nRCDTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents nROILTAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel22 As System.Windows.Forms.Panel
+    Friend WithEvents nRCLDAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents nRT2Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents nRT1Axis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel25 As System.Windows.Forms.Panel
+    Friend WithEvents nLUSDAxis As System.Windows.Forms.NumericUpDown
+    Friend WithEvents Panel26 As System.Windows.Forms.Panel
+    Friend WithEvents nLDIFAxis As System.Windows.Forms.NumericUpDown
+End Class
+End Namespace
