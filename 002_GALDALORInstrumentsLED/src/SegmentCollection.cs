@@ -14,7 +14,7 @@ namespace GALDALOR.Instruments.LED
 	/// <seealso cref="LED" />
 	/// <seealso cref="Count" />
 	/// <seealso cref="this" />
-	public class SegmentCollection : BaseCollection
+	public class SegmentCollection : GALDALOR.Instruments.Common.BaseCollection
 	{
 		/// <summary>
 		/// Pixel step between segments, rounded, from the last paint.

@@ -576,7 +576,7 @@ Public Class DrawData
     End Sub
     ''' <summary>
     ''' Collects the INDEX of every row whose time cell is "*"; the array is sized for total_select
-    ''' - 1 of them.
+    ''' - 1 of them and grows when unreadable times add more.
     ''' </summary>
     Private Sub GetStarIndex()
         If total_select > 1 Then
@@ -585,6 +585,7 @@ Public Class DrawData
             rec_num = 0
             For idx = 0 To total_rec - 1
                 If dgvCsvsheet.Item(1, idx).Value = CStr("*") Then
+                    If rec_num > UBound(star_idx) Then ReDim Preserve star_idx(rec_num)
                     star_idx(rec_num) = CInt(dgvCsvsheet.Item(0, idx).Value)
                     rec_num += 1
                 End If
@@ -671,6 +672,16 @@ Public Class DrawData
             data_idx(idx) = CInt(dgvCsvsheet.Item(0, idx).Value)
         Next
     End Sub
+    ''' <summary>
+    ''' Returns the first record whose time (seconds when ShowSeconds, as the plots use) is at or
+    ''' after TimeVal, or -1 when every time is earlier.
+    ''' </summary>
+    Public Function getDataIndex(ByVal TimeVal As Double) As Integer
+        For i As Integer = 0 To total_rec - 1
+            If TimeVal <= If(ShowSeconds, GetTimeS(i), GetTIME(i)) Then Return i
+        Next
+        Return -1 'index not found
+    End Function
     ''' <summary>
     ''' Swaps the first two parts around the current culture's date separator, e.g. 13/02/20 becomes
     ''' 02/13/20. With fewer than three parts the string is parsed as it stands.
@@ -945,7 +956,7 @@ Public Class DrawData
                 If RawData1.GetTIME(i) = x_value Then
                     idx = i
                     Exit For
-                ElseIf RawData1.GetTIME(i) <= x_value And RawData1.GetTIME(i + 1) >= x_value Then
+                ElseIf RawData1.GetTIME(i) <= x_value AndAlso RawData1.GetTIME(i + 1) >= x_value Then
                     idx = i + 1
                     Exit For
                 End If

@@ -299,7 +299,7 @@ Module Module1
         ' path the first line holds.
         If Not File.Exists(FilePath) Then
             FileOpen(ff, FilePath, OpenMode.Output)
-            DataFolderDir = ApplicationDir & "data"
+            DataFolderDir = ApplicationDir & "Data\"
             PrintLine(ff, DataFolderDir)
             FileClose(ff)
             If Not Directory.Exists(DataFolderDir) Then Directory.CreateDirectory(DataFolderDir)
@@ -307,6 +307,7 @@ Module Module1
             FileOpen(ff, FilePath, OpenMode.Input)
             DataFolderDir = LineInput(ff)
             FileClose(ff)
+            If Not DataFolderDir.EndsWith("\") Then DataFolderDir &= "\"
         End If
     End Sub
 

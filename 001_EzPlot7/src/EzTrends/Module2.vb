@@ -384,7 +384,7 @@ Module Module2
                             ch.AddXNull(RawData1.GetTimeS(idx))
                         End If
                     Else
-                        ch.AddXNull(RawData1.GetNumOfRecord(idx))
+                        ch.AddXNull(RawData1(idx))
                     End If
                 ' The x value must come from the same source as the other channels (record number,
                 ' seconds or time), or marks drift from the data. Nonzero codes other than 1 to 5
@@ -397,7 +397,7 @@ Module Module2
                             ch.AddXY(RawData1.GetTimeS(idx), 0)
                         End If
                     Else
-                        ch.AddXY(RawData1.GetNumOfRecord(idx), 0)
+                        ch.AddXY(RawData1(idx), 0)
                     End If
                     Select Case markData.data(idx)
                         Case 1

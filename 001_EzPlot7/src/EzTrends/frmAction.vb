@@ -601,11 +601,11 @@ Public Class frmAction
         local_drives_array = Directory.GetLogicalDrives
         ' Keeps Windows from showing a critical-error dialog when an empty removable drive is
         ' probed.
-        Call SetErrorMode(SEM_FAILCRITICALERRORS)
+        If Environment.OSVersion.Platform = PlatformID.Win32NT Then Call SetErrorMode(SEM_FAILCRITICALERRORS)
 
         For Each local_drv In local_drives_array
             Try
-                Dim drvSubstring As String = local_drv.Substring(0, 2)
+                Dim drvSubstring As String = local_drv.TrimEnd("\"c) ' "C:\" gives "C:"; a Linux mount point stays whole
                 Dim drvPath As String = "Win32_LogicalDisk='" & drvSubstring & "'"
                 Dim obj As New System.Management.ManagementObject(drvPath)
                 Dim drvType As UInteger = obj.Item("DriveType")

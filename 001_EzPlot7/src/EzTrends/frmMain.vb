@@ -22,6 +22,11 @@ Namespace EzTrends
 
 #Region "Windows Form Designer generated code "
 
+        Public Sub New()
+            MyBase.New()
+            InitializeComponent()
+        End Sub
+
 #Region "Variables"
 
         Dim simulatorOn As Boolean = False

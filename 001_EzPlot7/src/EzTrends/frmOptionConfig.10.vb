@@ -215,7 +215,7 @@ Partial Public Class frmOptionConfig
 		EZP.Prefs.cbTMARK = cbTMARK.Checked
 
 		EZP.Prefs.nLT1Axis = nLT1Axis.Value
-		EZP.Prefs.nLT2Axis = nLT1Axis.Value
+		EZP.Prefs.nLT2Axis = nLT2Axis.Value
 		EZP.Prefs.nLCLDAxis = nLCLDAxis.Value
 		EZP.Prefs.nLOILTAxis = nLOILTAxis.Value
 		EZP.Prefs.nLCDTAxis = nLCDTAxis.Value
@@ -226,7 +226,7 @@ Partial Public Class frmOptionConfig
 		EZP.Prefs.nLUSDAxis = nLUSDAxis.Value
 
 		EZP.Prefs.nRT1Axis = nRT1Axis.Value
-		EZP.Prefs.nRT2Axis = nRT1Axis.Value
+		EZP.Prefs.nRT2Axis = nRT2Axis.Value
 		EZP.Prefs.nRCLDAxis = nRCLDAxis.Value
 		EZP.Prefs.nROILTAxis = nROILTAxis.Value
 		EZP.Prefs.nRCDTAxis = nRCDTAxis.Value
@@ -241,8 +241,8 @@ Partial Public Class frmOptionConfig
 
 		EZP.Prefs.lEGTAxis = lEGTAxis.Value
 		EZP.Prefs.lCHTAxis = lCHTAxis.Value
-		EZP.Prefs.rEGTAxis = lEGTAxis.Value
-		EZP.Prefs.rCHTAxis = lCHTAxis.Value
+		EZP.Prefs.rEGTAxis = rEGTAxis.Value
+		EZP.Prefs.rCHTAxis = rCHTAxis.Value
 
 		EZP.Prefs.cbLE7 = cbLE7.Checked
 		EZP.Prefs.cbLE8 = cbLE8.Checked
@@ -281,6 +281,7 @@ Partial Public Class frmOptionConfig
 		EZP.Prefs.cbRFP = cbRFP.Checked
 		EZP.Prefs.cbRHP = cbRHP.Checked
 		EZP.Prefs.cbRNG = cbRNG.Checked
+		EZP.Prefs.cbRNP = cbRNP.Checked
 		EZP.Prefs.cbRTRQ = cbRTRQ.Checked
 		EZP.Prefs.cbRITT = cbRITT.Checked
 		EZP.Prefs.cbRHYD = cbRHYD.Checked
@@ -318,6 +319,9 @@ Partial Public Class frmOptionConfig
 		EZP.Prefs.nRITTAxis = nRITTAxis.Value
 		EZP.Prefs.nRHYDAxis = nRHYDAxis.Value
 		EZP.Prefs.nRHYD2Axis = nRHYD2Axis.Value
+		EZP.Prefs.nTBAT2Axis = nTBAT2Axis.Value
+		EZP.Prefs.nAMPAxis = nAMPAxis.Value
+		EZP.Prefs.nTAMP2Axis = nTAMP2Axis.Value
 
 		' Axis limits are stored as the raw text of the boxes, with no parsing or range check
 		' here. Empty or non-numeric text is saved unchanged, and whoever reads these prefs must

@@ -113,7 +113,7 @@ Partial Public Class frmOptionConfig
     End Sub
 
     ''' <summary>
-    ''' The position in chkboxArr is the variable index passed to get_GetVariables, so the checkbox
+    ''' The position in chkboxArr is the variable index passed to GetVariables, so the checkbox
     ''' order must match RawData1's variable order. A trace with no recorded data is disabled in
     ''' both the config and its checkbox, and CheckYAxisVisible then ignores it.
     ''' </summary>
@@ -122,8 +122,8 @@ Partial Public Class frmOptionConfig
         Dim obj As Object
         idx = 0
         For Each obj In chkboxArr
-            Dim struct As data_struct
-            struct = RawData1.get_GetVariables(idx)
+            Dim struct As DrawData.data_struct
+            struct = RawData1.GetVariables(idx)
             If struct.exist = True Then
                 trace_cfg(idx).enabled = True
                 obj.enabled = True

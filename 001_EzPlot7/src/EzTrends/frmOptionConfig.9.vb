@@ -208,7 +208,7 @@ Partial Public Class frmOptionConfig
         'Left Axis
 
         LoadValue(nLT1Axis, EZP.Prefs.nLT1Axis)
-        LoadValue(nLT1Axis, EZP.Prefs.nLT2Axis)
+        LoadValue(nLT2Axis, EZP.Prefs.nLT2Axis)
         LoadValue(nLCLDAxis, EZP.Prefs.nLCLDAxis)
         LoadValue(nLOILTAxis, EZP.Prefs.nLOILTAxis)
         LoadValue(nLCDTAxis, EZP.Prefs.nLCDTAxis)
@@ -221,7 +221,7 @@ Partial Public Class frmOptionConfig
 
         'Right Axis
         LoadValue(nRT1Axis, EZP.Prefs.nRT1Axis)
-        LoadValue(nRT1Axis, EZP.Prefs.nRT2Axis)
+        LoadValue(nRT2Axis, EZP.Prefs.nRT2Axis)
         LoadValue(nRCLDAxis, EZP.Prefs.nRCLDAxis)
         LoadValue(nROILTAxis, EZP.Prefs.nROILTAxis)
         LoadValue(nRCDTAxis, EZP.Prefs.nRCDTAxis)
@@ -269,15 +269,15 @@ Partial Public Class frmOptionConfig
 
         LoadValue(nTBAT2Axis, EZP.Prefs.nTBAT2Axis)
         LoadValue(nAMPAxis, EZP.Prefs.nAMPAxis)
-        LoadValue(nTAMP2Axis, EZP.Prefs.nAMP2Axis)
+        LoadValue(nTAMP2Axis, EZP.Prefs.nTAMP2Axis)
 
         'Scale
 
         LoadValue(lEGTAxis, EZP.Prefs.lEGTAxis)
         LoadValue(lCHTAxis, EZP.Prefs.lCHTAxis)
 
-        LoadValue(lEGTAxis, EZP.Prefs.rEGTAxis)
-        LoadValue(lCHTAxis, EZP.Prefs.rCHTAxis)
+        LoadValue(rEGTAxis, EZP.Prefs.rEGTAxis)
+        LoadValue(rCHTAxis, EZP.Prefs.rCHTAxis)
         ' As with sLineWidth, the control tLineWidth reads a preference with a different name,
         ' TLineThickness.
         LoadValue(tLineWidth, EZP.Prefs.TLineThickness)

@@ -5,7 +5,12 @@ Imports System.Data.OleDb
 Namespace EzTrends
 Public Class frmSplash
 
+    Private loaded As Boolean
+
     Private Sub frmSplash_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' Mono raises Load again when ShowInTaskbar is set below; the start runs once.
+        If loaded Then Return
+        loaded = True
 
         'hard code form and control size -- to reduce .jpg size
         Me.Size = New Size(610, 320)

@@ -26,8 +26,8 @@ Module ChildProcess
         Try
             proc.Start()
             ' Messages keep being pumped until the child reports responding. A process with no
-            ' main window reports responding at once.
-            Do While proc.Responding = False
+            ' main window reports responding at once. Mono never reports it, so only Windows waits.
+            Do While proc.Responding = False AndAlso Environment.OSVersion.Platform = PlatformID.Win32NT
                 Application.DoEvents()
             Loop
         Catch ex As Exception
@@ -36,25 +36,6 @@ Module ChildProcess
         Return True
     End Function
 
-    Public Function Start(ByVal ProcName As String, ByVal args As String, ByVal WaitForExit As Boolean) As Boolean
-        Dim proc As New Process
-        proc.StartInfo.FileName = ProcName
-        proc.StartInfo.Arguments = args
-        Try
-            proc.Start()
-            Do While proc.Responding = False
-                Application.DoEvents()
-            Loop
-            If WaitForExit Then
-                ' WaitForExit blocks this thread without pumping messages, so a UI caller stops
-                ' repainting until the child ends.
-                proc.WaitForExit()
-            End If
-        Catch ex As Exception
-            Return False
-        End Try
-        Return True
-    End Function
     Public Function SetPriority(ByVal ProgName As String, ByVal priority As ProcessPriorityClass)
         Try
             ' This applies to every matching process. The first failure shows a message and skips

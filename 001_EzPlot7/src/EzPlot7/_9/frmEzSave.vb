@@ -18,13 +18,13 @@ Public Class frmEzSave
     ''' This runs on every activation, so the label also refreshes after the Browse dialog closes. A
     ''' missing folder falls back to the Data folder under ApplicationDir.
     ''' </summary>
-    Private Sub frmEzSave_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub frmEzSave_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated, MyBase.Shown
         setDataFolder()
         Dim DataDir As String = DataFolderDir
         If Directory.Exists(DataDir) Then
             lblDataFolder.Text = DataDir
         Else
-            DataFolderDir = ApplicationDir & "Data"
+            DataFolderDir = ApplicationDir & "Data\"
             lblDataFolder.Text = DataFolderDir
         End If
     End Sub

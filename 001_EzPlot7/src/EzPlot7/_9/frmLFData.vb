@@ -117,7 +117,7 @@ Public Class frmLFData
         total_rec = RawData1.getTotalRec
         cyls = RawData1.Cyl_Num
 
-        plot_title = RawData1.GetPlotTitle()
+        plot_title = GetPlotTitle()
         If Not RawData1.isTwin Then
             AxiPlotX1.TitleText = plot_title
         Else
@@ -135,7 +135,7 @@ Public Class frmLFData
                     ' Only the fuel flow channel is smoothed. moveArr is indexed by raw channel
                     ' number, and every other slot stays empty. A failure here is treated as the
                     ' flight having no fuel flow data.
-                    moveArr(27).data = CalMoveAvg(RawData1.data_array(27).data, 2, 2)
+                    moveArr(27).data = CalMoveAvg(RawData1.GetVariables(27).data, 2, 2)
                 Catch ex As Exception
                     MessageBox.Show("No FF data. Could not do lean find.", "EzTrends", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     btnCalc.Enabled = False
@@ -164,8 +164,8 @@ Public Class frmLFData
 
                 ReDim moveArr(85)
                 Try
-                    moveArr(23).data = CalMoveAvg(RawData1.data_array(23).data, 2, 2)
-                    moveArr(65).data = CalMoveAvg(RawData1.data_array(65).data, 2, 2)
+                    moveArr(23).data = CalMoveAvg(RawData1.GetVariables(23).data, 2, 2)
+                    moveArr(65).data = CalMoveAvg(RawData1.GetVariables(65).data, 2, 2)
                 Catch ex As Exception
                     MessageBox.Show("No FF data. Could not do lean find.", "EzTrends", MessageBoxButtons.OK, MessageBoxIcon.Information)
                     btnCalc.Enabled = False
@@ -394,7 +394,7 @@ Public Class frmLFData
         Dim data_x As DrawData.data_struct
         Dim i As Integer
         If movePoint = 0 Then
-            data_x = RawData1.data_array(eng_chan)
+            data_x = RawData1.GetVariables(eng_chan)
         Else
             data_x = moveArr(eng_chan)
         End If
@@ -508,13 +508,13 @@ Public Class frmLFData
         afterPrintSetting(sender)
     End Sub
 
-    Private Sub AxiPlotX1_OnToolBarButtonClick(ByVal sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnToolBarButtonClickEvent) Handles AxiPlotX1.OnToolBarButtonClick
+    Private Sub AxiPlotX1_OnToolBarButtonClick(ByVal sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnToolBarButtonClickEvent) Handles AxiPlotX1.OnToolBarButtonClick, AxiPlotXR.OnToolBarButtonClick
         ' Any toolbar button swaps a white background to black and black to white. Other colors
         ' are left as they are.
-        If AxiPlotX1.BackGroundColor.Equals(Color.White) Then
-            switchColor(AxiPlotX1, Color.Black)
-        ElseIf AxiPlotX1.BackGroundColor.Equals(Color.Black) Then
-            switchColor(AxiPlotX1, Color.White)
+        If sender.BackGroundColor.Equals(Color.White) Then
+            switchColor(sender, Color.Black)
+        ElseIf sender.BackGroundColor.Equals(Color.Black) Then
+            switchColor(sender, Color.White)
         End If
     End Sub
 
@@ -705,7 +705,7 @@ Public Class frmLFData
     ''' start falling while fuel flow is not rising. On success, the sorted peaks, peak order and
     ''' spread are left set.
     ''' </summary>
-    Private Function FindLoP(ByRef sp As OWC.Worksheet) As Boolean
+    Private Function FindLoP(ByRef sp As DataGridView) As Boolean
         Dim myTotal, p1, p2, i, k As Integer
         Dim xAxis As iPlotLibrary.iPlotAxisX
         Dim vDataView As iPlotLibrary.iPlotDataViewX
@@ -721,7 +721,7 @@ Public Class frmLFData
                 xAxis = AxiPlotXR.get_XAxis(0) 'Get the x axis
                 vDataView = AxiPlotXR.get_DataView(0)
             End If
-            myTotal = sp.UsedRange.Rows.Count - 2 'get total row
+            myTotal = sp.Rows.Count - 1 'get total row
             'set the start and stop index.
             vXAxisMin = RawData1.getDataIndex(xAxis.Min)
             vXAxisMax = RawData1.getDataIndex(xAxis.Max) - 1
@@ -812,23 +812,37 @@ Public Class frmLFData
     End Function
 
     Private Function GetValue(ByVal data_idx As Integer, ByVal chan_idx As Integer) As Double
-        Return RawData1.data_array(chan_idx).data(data_idx)
+        Return RawData1.GetVariables(chan_idx).data(data_idx)
     End Function
+
+    ''' <summary>
+    ''' Copies one channel into report column col of the current engine's sheet: its title in row 1
+    ''' and its values for records rStart to rEnd from row 2 down, then moves col to the next column.
+    ''' </summary>
+    Private Sub CopyData(ByRef col As Integer, ByVal rStart As Integer, ByVal rEnd As Integer, ByVal chan As Integer)
+        Dim sheet As OWC.Worksheet = If(Rit_Engine, LF_DataR, LF_Data).ActiveSheet
+        Dim chan_data As DrawData.data_struct = RawData1.GetVariables(chan)
+        For r As Integer = rStart To rEnd
+            sheet.Range(Chr(96 + col) & (r - rStart + 2)).Value = IIf(chan_data.data(r) = 2.0E+200, "", chan_data.data(r))
+        Next
+        sheet.Range(Chr(96 + col) & 1).Value = chan_data.title
+        col += 1
+    End Sub
 
     ''' <summary>
     ''' Runs the left or single engine analysis and builds the report sheet from the source sheet
     ''' rows around the peaks.
     ''' </summary>
     Private Sub btnCalc_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalc.Click
-        Dim SPWks As OWC.Worksheet
-        Dim Row As OWC.Range
+        Dim SPWks As DataGridView
+        Dim Row As DataGridViewRow
         Dim RowPtr, TimeRow, j As Long
         Dim StartRow, EndRow, CellCount, DataRow As Integer
         Dim rStart, rEnd As Integer
 
         Rit_Engine = False
         Try
-            SPWks = RawData1.csvsheet.ActiveSheet
+            SPWks = RawData1.dgvCsvsheet
 
             Try
                 If Not FindLoP(SPWks) Then
@@ -843,7 +857,7 @@ Public Class frmLFData
             End Try
 
             Try
-                With SPWks.UsedRange.Rows
+                With SPWks.Rows
                     CellCount = cyls * 2 + 4            'get the number of columns to use, 4 extra use for one plot and two columns
                     If Not RawData1.isTwin() Then
                         StartRow = 0                    'start row in data array
@@ -901,7 +915,7 @@ Public Class frmLFData
                         ' Peak positions are record indexes, and they are used directly as row
                         ' numbers in the source sheet.
                         Row = .Item(RowPtr)
-                        LF_Data.ActiveSheet.Range("a" & TimeRow).Value = Row.Columns(2).text
+                        LF_Data.ActiveSheet.Range("a" & TimeRow).Value = Row.Cells(1).Value
                         TimeRow += 1
                     Next
 
@@ -1150,8 +1164,8 @@ Public Class frmLFData
 
             FileDlg.RestoreDirectory = True
             If FileDlg.ShowDialog(Me) <> DialogResult.OK Then Return
-            ' The folder kept for next time is the chosen path up to its last backslash.
-            Prefs.ExportDir = FileDlg.FileName.Substring(0, FileDlg.FileName.LastIndexOf("\"))
+            ' The folder kept for next time is the folder of the chosen path.
+            Prefs.ExportDir = System.IO.Path.GetDirectoryName(FileDlg.FileName)
             EZP.Save()
 
             LF_Data.ActiveSheet.Export(FileDlg.FileName)
@@ -1196,15 +1210,15 @@ Public Class frmLFData
     ''' right report sheet.
     ''' </summary>
     Private Sub btnCalcR_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCalcR.Click
-        Dim SPWks As OWC.Worksheet
-        Dim Row As OWC.Range
+        Dim SPWks As DataGridView
+        Dim Row As DataGridViewRow
         Dim RowPtr, TimeRow, j As Long
         Dim StartRow, EndRow, CellCount, DataRow As Integer
         Dim rStart, rEnd As Integer
 
         Rit_Engine = True
         Try
-            SPWks = RawData1.csvsheet.ActiveSheet
+            SPWks = RawData1.dgvCsvsheet
 
             Try
                 If Not FindLoP(SPWks) Then
@@ -1219,7 +1233,7 @@ Public Class frmLFData
             End Try
 
             Try
-                With SPWks.UsedRange.Rows
+                With SPWks.Rows
                     CellCount = cyls * 2 + 4            'get the number of columns to use, 4 extra use for one plot and two columns
                     ' Channel numbers where the right EGT and CHT channels start.
                     StartRow = 42                      'start row in data array
@@ -1260,7 +1274,7 @@ Public Class frmLFData
                     TimeRow = 2
                     For RowPtr = rStart To rEnd
                         Row = .Item(RowPtr)
-                        LF_DataR.ActiveSheet.Range("a" & TimeRow).Value = Row.Columns(2).text
+                        LF_DataR.ActiveSheet.Range("a" & TimeRow).Value = Row.Cells(1).Value
                         TimeRow += 1
                     Next
 
@@ -1329,7 +1343,7 @@ Public Class frmLFData
             FileDlg.InitialDirectory = Prefs.ExportDir
             FileDlg.RestoreDirectory = True
             If FileDlg.ShowDialog(Me) <> DialogResult.OK Then Return
-            Prefs.ExportDir = FileDlg.FileName.Substring(0, FileDlg.FileName.LastIndexOf("\"))
+            Prefs.ExportDir = System.IO.Path.GetDirectoryName(FileDlg.FileName)
             EZP.Save()
 
             LF_DataR.ActiveSheet.Export(FileDlg.FileName)

@@ -62,7 +62,10 @@ Public Class frmMem
         InitializeComponent()
         ' This must follow InitializeComponent, because the registration below passes Me.Handle as
         ' the window that receives the messages.
-        RegisterHidNotification()
+        Try
+            RegisterHidNotification()
+        Catch ex As TypeLoadException ' no user32 RegisterDeviceNotification (Mono): Me.Handle is made, so a delivered WM_DEVICECHANGE still reaches WndProc
+        End Try
     End Sub
 
     Public Sub RegisterHidNotification()
