@@ -76,6 +76,8 @@ Namespace AxOWC
             Dim y As Integer = HeaderHeight
             Dim sfLeft As New StringFormat With {.LineAlignment = StringAlignment.Center, .Trimming = StringTrimming.Character, .FormatFlags = StringFormatFlags.NoWrap}
             Dim sfMid As New StringFormat With {.Alignment = StringAlignment.Center, .LineAlignment = StringAlignment.Center}
+            vScroll.Maximum = Math.Max(200, sheet.UsedRange.R2 + 50)
+            Dim frozenY As Integer = -1
             For Each r As Integer In Shown(sheet.FrozenRows, vScroll.Value, OWC.Worksheet.MaxRows)
                 If y >= areaH Then Exit For
                 Dim h As Integer = 18
@@ -109,8 +111,9 @@ Namespace AxOWC
                     Next
                 End If
                 y += h
-                If r = sheet.FrozenRows Then g.DrawLine(Pens.Black, 0, y, areaW, y)
+                If r = sheet.FrozenRows Then frozenY = y
             Next
+            If frozenY > 0 Then g.DrawLine(Pens.Black, 0, frozenY, areaW, frozenY)
             g.FillRectangle(Brushes.Gainsboro, 0, 0, areaW, HeaderHeight)
             For k As Integer = 0 To cols.Count - 1
                 g.DrawRectangle(Pens.Gray, xs(k), 0, xs(k + 1) - xs(k), HeaderHeight)

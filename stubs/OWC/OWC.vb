@@ -140,6 +140,12 @@ Namespace OWC
                 End If
             Next
             Formats.RemoveAll(Function(f) f.R2 < f.R1)
+            ' Rows inserted or deleted inside the frozen rows widen or narrow them.
+            If FrozenRows >= row Then
+                FrozenRows += n
+            ElseIf FrozenRows >= lo Then
+                FrozenRows = lo - 1
+            End If
             Changed()
         End Sub
     End Class

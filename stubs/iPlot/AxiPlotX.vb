@@ -237,25 +237,25 @@ Namespace AxiPlotLibrary
             Dim palette() As Color = {Color.Red, Color.Lime, Color.Blue, Color.Yellow, Color.Aqua, Color.Fuchsia, Color.Orange, Color.White}
             ch.Color = CUInt(ColorTranslator.ToOle(palette(channels.Count Mod palette.Length)))
             channels.Add(ch)
-            Invalidate()
+            RequestRedraw()
             Return channels.Count - 1
         End Function
 
         Public Sub RemoveAllChannels()
             channels.Clear()
-            Invalidate()
+            RequestRedraw()
         End Sub
 
         Public Sub DeleteChannel(ByVal index As Integer)
             channels.RemoveAt(index)
-            Invalidate()
+            RequestRedraw()
         End Sub
 
         Public Sub ClearAllData()
             For Each ch As iPlotChannelX In channels
                 ch.Clear()
             Next
-            Invalidate()
+            RequestRedraw()
         End Sub
 
         Public Function GetChannelIndexByName(ByVal channelName As String) As Integer
@@ -274,24 +274,24 @@ Namespace AxiPlotLibrary
 
         Public Function AddLimit() As Integer
             limits.Add(New iPlotLimitX With {.Owner = Me, .XAxisName = xAxes(0).Name, .YAxisName = yAxes(0).Name})
-            Invalidate()
+            RequestRedraw()
             Return limits.Count - 1
         End Function
 
         Public Sub RemoveAllLimits()
             limits.Clear()
-            Invalidate()
+            RequestRedraw()
         End Sub
 
         Public Function AddAnnotation() As Integer
             annotations.Add(New iPlotAnnotationX With {.Owner = Me})
-            Invalidate()
+            RequestRedraw()
             Return annotations.Count - 1
         End Function
 
         Public Sub RemoveAllAnnotations()
             annotations.Clear()
-            Invalidate()
+            RequestRedraw()
         End Sub
 
         ' ---- title and colours ----
@@ -300,7 +300,7 @@ Namespace AxiPlotLibrary
                 Return _titleText
             End Get
             Set(value As String)
-                _titleText = If(value, "") : Invalidate()
+                _titleText = If(value, "") : RequestRedraw()
             End Set
         End Property
 
@@ -309,7 +309,7 @@ Namespace AxiPlotLibrary
                 Return _titleVisible
             End Get
             Set(value As Boolean)
-                _titleVisible = value : Invalidate()
+                _titleVisible = value : RequestRedraw()
             End Set
         End Property
 
@@ -318,7 +318,7 @@ Namespace AxiPlotLibrary
                 Return _titleFontColor
             End Get
             Set(value As Color)
-                _titleFontColor = value : Invalidate()
+                _titleFontColor = value : RequestRedraw()
             End Set
         End Property
 
@@ -328,7 +328,7 @@ Namespace AxiPlotLibrary
                 Return _backGroundColor
             End Get
             Set(value As Color)
-                _backGroundColor = value : Invalidate()
+                _backGroundColor = value : RequestRedraw()
             End Set
         End Property
 
@@ -418,7 +418,17 @@ Namespace AxiPlotLibrary
         End Function
 
         ' ---- painting ----
+        Private redrawPending As Boolean
+
+        ''' <summary>Asks for one repaint however many parts change before it (points are added one by one).</summary>
+        Friend Sub RequestRedraw()
+            If redrawPending Then Exit Sub
+            redrawPending = True
+            Invalidate()
+        End Sub
+
         Protected Overrides Sub OnPaint(ByVal e As PaintEventArgs)
+            redrawPending = False
             Dim g As Graphics = e.Graphics
             g.Clear(_backGroundColor)
             Dim p As Rectangle = PlotRect()
@@ -567,14 +577,14 @@ Namespace AxiPlotLibrary
 
         Private Sub DrawLegend(ByVal g As Graphics)
             Dim entries As List(Of Integer) = LegendEntries()
-            Using fb As New SolidBrush(Ole(legend0.FontColor))
+            Using fb As New SolidBrush(Ole(legend0.FontColor)), boldFont As New Font(Font, FontStyle.Bold)
                 For k As Integer = 0 To entries.Count - 1
                     Dim ch As iPlotChannelX = channels(entries(k))
                     Dim r As Rectangle = LegendRect(k)
                     Using b As New SolidBrush(Ole(ch.Color))
                         g.FillRectangle(b, r.Left, r.Top + 3, 10, r.Height - 6)
                     End Using
-                    Dim f As Font = If(ch.TraceLineWidth > 1, New Font(Font, FontStyle.Bold), Font)
+                    Dim f As Font = If(ch.TraceLineWidth > 1, boldFont, Font)
                     g.DrawString(If(ch.TitleText <> "", ch.TitleText, ch.Name), f, fb, r.Left + 13, r.Top)
                 Next
             End Using
@@ -655,9 +665,9 @@ Namespace AxiPlotLibrary
             Select Case dragMode
                 Case DragKind.Pending
                     If (Math.Abs(e.X - downAt.X) > 3 OrElse Math.Abs(e.Y - downAt.Y) > 3) AndAlso toolBar0.ShowZoomBoxButton Then dragMode = DragKind.Zoom
-                    Invalidate()
+                    RequestRedraw()
                 Case DragKind.Zoom
-                    Invalidate()
+                    RequestRedraw()
                 Case DragKind.Cursor
                     cursor0.Pointer1Position = Math.Max(0, Math.Min(100, (e.X - p.Left) / p.Width * 100))
                     RaiseEvent OnMouseMoveDataCursor(Me, New IiPlotXEvents_OnMouseMoveDataCursorEvent())
@@ -675,7 +685,7 @@ Namespace AxiPlotLibrary
             If mode = DragKind.Zoom Then
                 Dim r As Rectangle = Rectangle.Intersect(p, Rectangle.FromLTRB(Math.Min(downAt.X, e.X), Math.Min(downAt.Y, e.Y), Math.Max(downAt.X, e.X), Math.Max(downAt.Y, e.Y)))
                 If r.Width > 3 AndAlso r.Height > 3 Then ZoomTo(p, r)
-                Invalidate()
+                RequestRedraw()
             ElseIf mode = DragKind.Pending OrElse (mode = DragKind.Cursor AndAlso e.Location = downAt) Then
                 ClickOnPlot(p, e.Location)
             End If

@@ -61,9 +61,9 @@ Namespace iPlotLibrary
 
     ''' <summary>Base of the chart's parts: a change asks the chart to redraw.</summary>
     Public MustInherit Class iPlotPart
-        Friend Owner As Control
+        Friend Owner As AxiPlotLibrary.AxiPlotX
         Protected Sub Changed()
-            If Owner IsNot Nothing Then Owner.Invalidate()
+            If Owner IsNot Nothing Then Owner.RequestRedraw()
         End Sub
     End Class
 

@@ -88,8 +88,8 @@ Public Class Preferences
     Public nLHYD2Axis As Integer = 3, nRFF2Axis As Integer = 4, nTRFLAxis As Integer = 3, nRFL2Axis As Integer = 3, nRFL3Axis As Integer = 3
     Public nROILPAxis As Integer = 4, nRIATAxis As Integer = 3, nRFPAxis As Integer = 4, nRHPAxis As Integer = 3, nRNGAxis As Integer = 4
     Public nRNPAxis As Integer = 1, nRTRQAxis As Integer = 4, nRITTAxis As Integer = 1, nRHYDAxis As Integer = 3, nRHYD2Axis As Integer = 3
-    Public nTBAT2Axis As Integer = 3, nAMPAxis As Integer = 3, lEGTAxis As Integer = 1, lCHTAxis As Integer = 2, rEGTAxis As Integer = 1
-    Public rCHTAxis As Integer = 2, TLineThickness As Integer = 1
+    Public nTBAT2Axis As Integer = 3, nAMPAxis As Integer = 3, nTAMP2Axis As Integer = 3, lEGTAxis As Integer = 1, lCHTAxis As Integer = 2
+    Public rEGTAxis As Integer = 1, rCHTAxis As Integer = 2, TLineThickness As Integer = 1
     ' Y-axis limits (text of the option dialog's boxes)
     Public txtMax1 As String = "2700", txtMin1 As String = "500", txtMax2 As String = "800", txtMin2 As String = "500"
     Public txtMax3 As String = "100", txtMin3 As String = "0", txtMax4 As String = "50.0", txtMin4 As String = "0"
