@@ -74,12 +74,11 @@ Public Class frmArchives
         Dim found As Boolean = False
         Dim loopvar As Integer
         Dim cur_aircraft_id As Integer
-        ' dataFile is expected to be a full path. The text after the last backslash becomes
-        ' File_Name and the text before it becomes File_Path. For example "X\N1\R1.JPI" gives
-        ' "X\N1" and "R1.JPI".
+        ' dataFile is expected to be a full path. The file name becomes File_Name and its folder
+        ' becomes File_Path. For example "X\N1\R1.JPI" gives "X\N1" and "R1.JPI".
         Dim folder_word_position As Integer = dataFile.LastIndexOf("\")
-        Dim local_filename As String = dataFile.Substring(folder_word_position + 1)
-        Dim local_folder As String = dataFile.Substring(0, folder_word_position)
+        Dim local_filename As String = Path.GetFileName(dataFile)
+        Dim local_folder As String = Path.GetDirectoryName(dataFile)
         Dim local_aircraft_name As String = AircraftName
 
         Try

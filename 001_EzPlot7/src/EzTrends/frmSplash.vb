@@ -295,6 +295,11 @@ Public Class frmSplash
     ''' <summary>
     ''' End stops the process immediately without closing the other forms.
     ''' </summary>
+    ' Opacity 0 does not hide a window under Mono, so a splash made transparent in Load is hidden once shown.
+    Private Sub frmSplash_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If Me.Opacity = 0 Then Me.Hide()
+    End Sub
+
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
         End
     End Sub

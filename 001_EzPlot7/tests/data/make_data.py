@@ -15,7 +15,10 @@ All files are old protocol (model < 900, one flag byte per record).
   export.csv   flight 103 as the CSV export writes it (6 quoted lines, column line, rows), en-US culture
 
 Lean find (flight 102, records 40-85): fuel flow falls 0.1 GPH per record from 14.2; the EGTs peak in the order
-  E3 (record 52), E1 (56), E6 (60), E2 (64), E4 (68), E5 (72) -> peak order "3,1,6,2,4,5".
+  E3 (record 52), E1 (56), E6 (60), E2 (64), E4 (68), E5 (72) -> peak order "3,1,6,2,4,5",
+  fuel flow 13.0 at the first peak and 11.0 at the last (spread 2.0 GPH).
+The twin file has no MAP columns: RMAP sits in group 11, which an old-protocol record cannot carry.
+python3 make_data.py --expected DIR also writes DIR/flt<id>.txt, the ReadRecord output (en-US) for every flight.
 """
 import datetime
 import os
