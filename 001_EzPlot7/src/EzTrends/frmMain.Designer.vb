@@ -605,7 +605,6 @@ Namespace EzTrends
             'ToolBar1
             '
             Me.ToolBar1.Buttons.AddRange(New System.Windows.Forms.ToolBarButton() {Me.tbPlot, Me.tbPlotRight, Me.tbPlotOption, Me.tbData, Me.tbSimulator, Me.tbStartMenu, Me.tbNewFile, Me.tbNewFlight, Me.tbExport, Me.tbLFReport, Me.tbHelp})
-            Me.ToolBar1.ButtonSize = New System.Drawing.Size(20, 5)
             Me.ToolBar1.DropDownArrows = True
             Me.ToolBar1.ImageList = Me.ImageList1
             Me.ToolBar1.Location = New System.Drawing.Point(0, 0)

@@ -958,14 +958,14 @@ Namespace EzTrends
         End Sub
 
         Private Sub menuSeconds_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuSeconds.Click
-            ' ShowSeconds is set before the replot, as in changetoAllPointsPlot. Only Graph1 and
-            ' OptionGraph1 are redrawn.
+            ' ShowSeconds is set before the replot, as in changetoAllPointsPlot.
             InitMoveAvgFlg()
             ShowSeconds = True
             menuSeconds.Checked = True
             menuHMS.Checked = False
             Me.Cursor = Cursors.WaitCursor
             Graph1.Plot()
+            If RawData1.IsTwin Then RightGraph1.Plot()
             OptionGraph1.initPlot()
             Me.Cursor = Cursors.Default
         End Sub
@@ -977,6 +977,7 @@ Namespace EzTrends
             menuHMS.Checked = True
             Me.Cursor = Cursors.WaitCursor
             Graph1.Plot()
+            If RawData1.IsTwin Then RightGraph1.Plot()
             OptionGraph1.initPlot()
             Me.Cursor = Cursors.Default
         End Sub
@@ -1040,9 +1041,8 @@ Namespace EzTrends
                 If fDialog.ShowDialog(Me) <> Windows.Forms.DialogResult.OK Then
                     Return
                 End If
-                ' The stored folder is everything before the last backslash of the chosen path:
-                ' C:\Data\Flt12.csv stores C:\Data.
-                EZP.Prefs.ExportDir = fDialog.FileName.Substring(0, fDialog.FileName.LastIndexOf("\"))
+                ' The stored folder is the folder of the chosen path: C:\Data\Flt12.csv stores C:\Data.
+                EZP.Prefs.ExportDir = Path.GetDirectoryName(fDialog.FileName)
                 EZP.Save()
                 SaveCSVFile(fDialog.FileName)
                 MessageBox.Show("Flight data exported to '" & fDialog.FileName & "'", "Export Complete", MessageBoxButtons.OK, MessageBoxIcon.Information)

@@ -272,7 +272,7 @@ Public Class frmOption
                 addEachChannel()
             Next
         Else
-            For i As Integer = 0 To 85
+            For i As Integer = 0 To 88
                 addEachChannel()
             Next
 
@@ -329,7 +329,7 @@ Public Class frmOption
                 End If
             Next
         Else
-            For j = 0 To 85
+            For j = 0 To 88
                 If OptionCfg.T_TraceCfg(j).enabled = True And OptionCfg.T_TraceCfg(j).checked = True And OptionCfg.T_TraceCfg(j).axis_num = idx + 1 Then
                     ' Twin groups are kept per engine side: left EGT 0 to 5, left CHT 9 to 14,
                     ' right EGT 42 to 47 and right CHT 51 to 56.
@@ -679,21 +679,21 @@ Public Class frmOption
         If RawData1.IsTwin = False Then
             ' moveArr is reallocated on every click, so averages from an earlier run are dropped
             ' before refilling.
-            ReDim moveArr(42)
+            ReDim moveArr(51)
         Else
-            ReDim moveArr(85)
+            ReDim moveArr(88)
         End If
        
         If movePoint <> 0 Then
             '----------------Move Average the data
             If RawData1.IsTwin = False Then
-                For p As Integer = 0 To 42
+                For p As Integer = 0 To 51
                     If (OptionCfg.S_TraceCfg(p).enabled = True) Then
                         moveArr(p).data = CalMoveAvg(RawData1.GetVariables(p).data, movePoint, 0)
                     End If
                 Next
             Else
-                For p As Integer = 0 To 85
+                For p As Integer = 0 To 88
                     If (OptionCfg.T_TraceCfg(p).enabled = True) Then
                         moveArr(p).data = CalMoveAvg(RawData1.GetVariables(p).data, movePoint, 0)
                     End If

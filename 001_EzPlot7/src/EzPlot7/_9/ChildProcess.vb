@@ -23,6 +23,11 @@ Module ChildProcess
 
         proc.StartInfo.FileName = ProcName
         proc.StartInfo.Arguments = args
+        ' Mono does not hand a document to its viewer: on Linux the desktop's opener (xdg-open) takes it.
+        If Environment.OSVersion.Platform = PlatformID.Unix AndAlso IO.File.Exists(ProcName) AndAlso Not ProcName.ToLower.EndsWith(".exe") Then
+            proc.StartInfo.FileName = "xdg-open"
+            proc.StartInfo.Arguments = Chr(34) & IO.Path.GetFullPath(ProcName).Replace("\", "/") & Chr(34)
+        End If
         Try
             proc.Start()
             ' Messages keep being pumped until the child reports responding. A process with no
