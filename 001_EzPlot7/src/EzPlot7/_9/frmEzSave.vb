@@ -12,6 +12,8 @@ Public Class frmEzSave
     Private Sub cmdBrowse_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmdBrowse.Click
         Dim frmFolder As New frmDataFolder()
         frmFolder.ShowDialog()
+        ' Without a window manager (Mono under X) Activated does not follow the dialog, so the label is refreshed here.
+        frmEzSave_Activated(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>
