@@ -22,16 +22,9 @@ Public Class CaptureForm
 
         l_grfx = Graphics.FromImage(l_bmp)
 
-        ' The window DC includes borders, matching Width and Height, which are the control's outer
-        ' size.
-        l_srcDC = GetWindowDC(l_hwnd)
-        l_hdc = l_grfx.GetHdc
-
-        BitBlt(l_hdc.ToInt32, 0, 0, Control.Width, Control.Height, l_srcDC, 0, 0, SRCCOPY)
-
-        ' The bitmap's drawing must be handed back before the bitmap is used or returned.
-        l_grfx.ReleaseHdc(l_hdc)
-        ReleaseDC(l_hwnd, l_srcDC)
+        ' The screen area from the control's outer corner includes borders, matching Width and
+        ' Height, which are the control's outer size (no user32/gdi32 calls, so it runs on Mono too).
+        l_grfx.CopyFromScreen(If(Control.Parent Is Nothing, Control.Location, Control.Parent.PointToScreen(Control.Location)), Point.Empty, Control.Size)
 
         Return l_bmp
     End Function

@@ -2470,7 +2470,7 @@ Nextrec:
             ' DIF and RDIF use the minimum and maximum gathered from earlier columns of this same
             ' row. The EGT columns must therefore come before DIF in Header_Index, which holds
             ' because columns follow header-table order. Only fields whose raw byte was nonzero
-            ' count. The ranges are header indices 0-8 for single engines, 0-5 and 22-26 for
+            ' count. The ranges are header indices 0-8 for single engines, 0-5 and 22-27 for
             ' twins, and 0-8 and 42-50 for EDM960 pistons.
             If (Twin_Flg = False) Then  'if not twin engine
                 If (hdr_idx < (3 * 3)) Then
@@ -2487,7 +2487,7 @@ Nextrec:
                             If (data_carrier > max_t2) Then max_t2 = data_carrier
                         End If
                     End If
-                    If ((hdr_idx > 6 + 15) And (hdr_idx < 6 + 15 + 6)) Then
+                    If ((hdr_idx > 6 + 15) And (hdr_idx < 6 + 15 + 7)) Then
                         If (Data_Bytes(lo_byte, lo_bit).is_valid) Then
                             If (data_carrier < min_right) Then min_right = data_carrier
                             If (data_carrier > max_right) Then max_right = data_carrier

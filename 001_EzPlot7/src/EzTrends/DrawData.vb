@@ -943,7 +943,7 @@ Public Class DrawData
         MainForm.MoveSimulators(row_idx)
     End Sub
     ''' <summary>
-    ''' Returns the first row whose time equals x_value, or the row just after the interval holding
+    ''' Returns the first row whose time (seconds with ShowSeconds) equals x_value, or the row just after the interval holding
     ''' it; with no match the result is row 0. When AddFlight is set, x_value is taken as the row
     ''' index, rounded.
     ''' </summary>
@@ -953,10 +953,10 @@ Public Class DrawData
         rec_count = Me.dgvCsvsheet.Rows.Count
         If Not AddFlight Then
             For i = 0 To rec_count - 1
-                If RawData1.GetTIME(i) = x_value Then
+                If If(ShowSeconds, RawData1.GetTimeS(i), RawData1.GetTIME(i)) = x_value Then
                     idx = i
                     Exit For
-                ElseIf RawData1.GetTIME(i) <= x_value AndAlso RawData1.GetTIME(i + 1) >= x_value Then
+                ElseIf If(ShowSeconds, RawData1.GetTimeS(i), RawData1.GetTIME(i)) <= x_value AndAlso If(ShowSeconds, RawData1.GetTimeS(i + 1), RawData1.GetTIME(i + 1)) >= x_value Then
                     idx = i + 1
                     Exit For
                 End If

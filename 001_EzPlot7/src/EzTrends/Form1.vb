@@ -131,8 +131,9 @@ Public Class Form1
         End If
         For cnt = 1 To 5
             Try
-                FltDetail(0, cnt) = line(cnt)
-                parseDetail(line(cnt))
+                ' The export writes its info lines in quotes, which LoadCSV keeps.
+                FltDetail(0, cnt) = line(cnt).Replace("""", "")
+                parseDetail(FltDetail(0, cnt))
             Catch ex As Exception
             End Try
         Next
@@ -586,9 +587,12 @@ Notthing:
                 ProgressBar1.Value = ProgressBar1.Maximum
                 Label1.Text = "Loading Main Graph..."
                 Refresh()
-                Graph1.Show()
+                ' Mono copies the menu bar once, when a maximized MDI child is first shown, so the
+                ' menus are enabled before Show.
+                EnableMainMenu(True)
                 EnabledSingleMenu(True)
                 EnabledTwinMenu(False)
+                Graph1.Show()
             End If
         Catch ex As Exception
 

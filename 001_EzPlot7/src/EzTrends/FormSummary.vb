@@ -243,6 +243,17 @@ Public Class FormSummary
 
     End Sub
 
+    Private Sub FormSummary_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+        ' The X only hides the form, which the Summary menus show again; StartAction sets
+        ' ClickImport before it closes the views for good.
+        If Not ClickImport Then
+            e.Cancel = True
+            Me.Hide()
+        Else
+            e.Cancel = False
+        End If
+    End Sub
+
 
 End Class
 End Namespace

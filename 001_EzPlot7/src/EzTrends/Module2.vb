@@ -561,6 +561,8 @@ Module Module2
                 RawData1.dgvCsvsheet.Rows(i).Selected = False
             End If
         Next i
+        ' Mono's FirstDisplayedScrollingRowIndex does not scroll; making the row current does.
+        RawData1.dgvCsvsheet.CurrentCell = RawData1.dgvCsvsheet.Rows(idx).Cells(0)
         If (idx - 5 > 0) Then
             RawData1.dgvCsvsheet.FirstDisplayedScrollingRowIndex = idx - 5
         Else

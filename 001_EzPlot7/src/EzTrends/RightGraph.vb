@@ -375,8 +375,6 @@ Public Class RightGraph
         num_variables = dataSeries.Count
         setChart()
 
-        GetMark(Me.AxiPlotX1, MARK_AXIS)
-
     End Sub
     Private Sub RightGraph_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If AddFlight = False Then

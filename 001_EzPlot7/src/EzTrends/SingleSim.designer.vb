@@ -96,6 +96,8 @@ Namespace EzTrends
         '
         'txtRPM
         '
+        ' AutoSize: Mono draws no text in a label whose font is taller than the label.
+        Me.txtRPM.AutoSize = True
         Me.txtRPM.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.txtRPM.ForeColor = System.Drawing.Color.Gold
         Me.txtRPM.Location = New System.Drawing.Point(24, 0)

@@ -117,14 +117,14 @@ Public Class SingleSim
 
     ''' <summary>
     ''' Wraps to the first record so playback loops. After each tick rec_idx already points at the
-    ''' next record to show.
+    ''' next record to show, never one past the last, which NRM and the cursors read.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        displayAll(rec_idx)
+        rec_idx += 1
         If rec_idx > total_rec - 1 Then
             rec_idx = 0
         End If
-        displayAll(rec_idx)
-        rec_idx += 1
 
     End Sub
 

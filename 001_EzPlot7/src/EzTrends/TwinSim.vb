@@ -178,13 +178,13 @@ Public Class TwinSim
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        ' Wraps before displaying, so playback restarts at record 0 once the last record has been
-        ' shown.
+        ' Wraps after displaying, so playback restarts at record 0 once the last record has been
+        ' shown and rec_idx, which NRM and the cursors read, never points past the last record.
+        Call displayAll(rec_idx)
+        rec_idx += 1
         If rec_idx > (total_rec - 1) Then
             rec_idx = 0
         End If
-        Call displayAll(rec_idx)
-        rec_idx += 1
     End Sub
 
     ''' <summary>

@@ -145,9 +145,10 @@ Public Class frmAction
             System.IO.File.Copy(j_file, local_file)
         Catch ex As Exception
             ' DealwithSameFiles takes local_file ByRef, so a renamed target flows back here and
-            ' the decompress steps below read the renamed copy.
+            ' the decompress steps below read the renamed copy; Nothing means it was not stored.
             Call DealwithSameFiles(j_file, local_file)
         End Try
+        If local_file Is Nothing Then Exit Sub ' the source stays on the stick
 
         Select Case a_mode
             Case "Copy"
@@ -171,11 +172,11 @@ Public Class frmAction
 
     Private Function IsInsideFolder(ByVal baseFolder As String, ByVal candidate As String) As Boolean
         Try
-            ' The trailing "\" makes "C:\Data" fail to match "C:\Data2\x". An ID that is rooted or
+            ' The trailing separator makes "C:\Data" fail to match "C:\Data2\x". An ID that is rooted or
             ' climbs with ".." resolves outside the base and is rejected, while an empty ID
             ' resolves to the base itself and passes. Any path error returns False.
-            Dim base_full As String = Path.GetFullPath(If(String.IsNullOrEmpty(baseFolder), ".", baseFolder)).TrimEnd("\"c, "/"c) & "\"
-            Dim cand_full As String = Path.GetFullPath(If(String.IsNullOrEmpty(candidate), ".", candidate)).TrimEnd("\"c, "/"c) & "\"
+            Dim base_full As String = Path.GetFullPath(If(String.IsNullOrEmpty(baseFolder), ".", baseFolder)).TrimEnd("\"c, "/"c) & Path.DirectorySeparatorChar
+            Dim cand_full As String = Path.GetFullPath(If(String.IsNullOrEmpty(candidate), ".", candidate)).TrimEnd("\"c, "/"c) & Path.DirectorySeparatorChar
             Return cand_full.StartsWith(base_full, StringComparison.OrdinalIgnoreCase)
         Catch ex As Exception
             Return False
@@ -198,8 +199,12 @@ Public Class frmAction
             End If
         Else
             d_file = CreateNewFileName(exist_file)
+            If d_file Is Nothing Then Exit Sub ' no free name left
             If MessageBox.Show("""" & s_file & """ will be given a new name """ & d_file & """.", "EzTrends", MessageBoxButtons.YesNo) = DialogResult.Yes Then
                 System.IO.File.Copy(s_file, d_file, True)
+            Else
+                System.IO.File.Delete(d_file) ' the empty placeholder CreateNewFileName made
+                d_file = Nothing
             End If
         End If
     End Sub
@@ -340,8 +345,8 @@ Public Class frmAction
 
         'separate local_telveria_file and local_telveria_file_path
         temp_index = dataFile.LastIndexOf("\")
-        local_telveria_file = dataFile.Substring(temp_index + 1)
-        local_telveria_file_path = dataFile.Substring(0, temp_index)
+        local_telveria_file = Path.GetFileName(dataFile)
+        local_telveria_file_path = Path.GetDirectoryName(dataFile)
 
         Try
             Dim strSQL As String

@@ -414,8 +414,9 @@ Public Class frmArchives
 
         End If
 
+        ' Patterns match case-sensitively on Linux, so both cases are listed.
         OpenFileDialog1.Filter = _
-        "Data files (*.DAT;*.JPI)|*.DAT;*.JPI" & "|All files (*.*)|*.*"
+        "Data files (*.TELVERIA;*.DAT;*.JPI;*.CSV)|*.TELVERIA;*.telveria;*.DAT;*.dat;*.JPI;*.jpi;*.CSV;*.csv" & "|All files (*.*)|*.*"
 
         OpenFileDialog1.RestoreDirectory = True
 
@@ -600,6 +601,9 @@ Public Class frmArchives
         'OAT unit for each flight
         ReDim OATUnit(total_select - 1)
 
+        ' A CSV flight has no FLTFILE row: id 0.
+        ReDim Flt_File_ID_Arr(total_select - 1)
+
         ' For CSV, plotFileName(0) holds the file path instead of a flight number.
         plotFileName(total_select - 1) = filename
 
@@ -764,7 +768,7 @@ Public Class frmArchives
 
         End If
 
-        OpenFileDialog1.Filter = "PDB files (* .PDB)|*.PDB" & "|All files (*.*)|*.*"
+        OpenFileDialog1.Filter = "PDB files (* .PDB)|*.PDB;*.pdb" & "|All files (*.*)|*.*"
         OpenFileDialog1.RestoreDirectory = True
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -816,7 +820,7 @@ Public Class frmArchives
 
             End If
 
-            Samepath = folder_path & jpiFile.Substring(number + 1)
+            Samepath = folder_path & Path.GetFileName(jpiFile)
 
             If IO.File.Exists(Samepath) Then
 
@@ -914,7 +918,7 @@ Public Class frmArchives
 
         End If
 
-        OpenFileDialog1.Filter = "Data files (*.DAT; *.JPI)|*.DAT; *.JPI|All Files (*.*)|*.*"
+        OpenFileDialog1.Filter = "Data files (*.TELVERIA; *.DAT; *.JPI)|*.TELVERIA;*.telveria;*.DAT;*.dat;*.JPI;*.jpi|All Files (*.*)|*.*"
         OpenFileDialog1.RestoreDirectory = True
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -1124,7 +1128,8 @@ Public Class frmArchives
                     Return ""
             End Select
 
-            fName = DataName & fNumber & Ext
+            ' The new name goes in the folder of eFile, the aircraft folder.
+            fName = Path.Combine(Path.GetDirectoryName(eFile), DataName & fNumber & Ext)
 
             Try
                 ' FileMode.CreateNew fails when the name already exists, so the first free name is
@@ -1346,8 +1351,8 @@ Public Class frmArchives
             FltID(loopvar) = local_flt_id
 
             'During compare data, FltID and Flt_File_ID_Arr are used, so we need store the value of Fltfile.ID and CurDatafileID to FilIDAr() array.
-            'for cross plot
-            Flt_File_ID_Arr(loopvar) = writetoFltFileIDArr(temp_str)
+            'for cross plot. The list text ends with a space that the stored Flt_Info lacks.
+            Flt_File_ID_Arr(loopvar) = writetoFltFileIDArr(Trim(temp_str))
 
         Next loopvar
 

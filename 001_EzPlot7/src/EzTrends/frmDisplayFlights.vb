@@ -785,7 +785,7 @@ Public Class frmDisplayFlights
         Dim AllInfo As String() = Split(FltTag, Cur_Spr)
 
         myFile = AllInfo(tag_order.FILE_NAME)
-        myPath = AllInfo(tag_order.FILE_PATH) & "\" & myFile
+        myPath = IO.Path.Combine(AllInfo(tag_order.FILE_PATH), myFile)
         ' The tag parts are strings converted implicitly. The duration is parsed with the same
         ' culture that formatted it in AddFltItem.
         myFltNum = AllInfo(tag_order.FLT_NUM)
@@ -1919,17 +1919,13 @@ Public Class frmDisplayFlights
         Dim local_file_name, last_file_name As String
         Dim local_file_path As String
         Dim local_aircraft_id As Integer
-        Dim path_len As Integer
-
-        'find the last "\" in fullpath of file_path
-        path_len = dataFile.LastIndexOf("\")
 
         'Get file_name from full path name
-        last_file_name = dataFile.Substring(path_len + 1)
+        last_file_name = IO.Path.GetFileName(dataFile)
 
-        ' dataFile comes from Directory.GetFiles, so it holds a full path and LastIndexOf finds a
-        ' backslash. Everything before that backslash is stored as File_Path.
-        local_file_path = dataFile.Substring(0, path_len)
+        ' dataFile comes from Directory.GetFiles, so it holds a full path. Its folder is stored as
+        ' File_Path.
+        local_file_path = IO.Path.GetDirectoryName(dataFile)
         local_aircraft_id = 0 'Read from database in the beginning
         local_file_name = last_file_name
 

@@ -682,6 +682,10 @@ Namespace EzTrends
 
         Private Sub MenuViewConfig_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuViewConfig.Click
             OptionCfg.ShowDialog()
+            ' The dialog ends by hiding itself; Mono then leaves the open windows disabled.
+            For Each f As Form In Application.OpenForms
+                f.Enabled = True
+            Next
         End Sub
 
         Private Sub menuViewSimulator_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuViewSimulator.Click
@@ -995,10 +999,9 @@ Namespace EzTrends
 
 #Region " Help Update "
         Private Sub menuHelpUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuHelpUpdate.Click
-            ' ".\EzUpdate.exe" is resolved against the current directory of the process. The
-            ' export dialog sets RestoreDirectory, so browsing there does not move it. The quotes
-            ' keep an executable path with spaces as one argument.
-            ChildProcess.Start(".\EzUpdate.exe", "/C /PROG=EzTrends /APP=""EzTrends"" /IDIR=""" + Application.ExecutablePath + """", Nothing)
+            ' EzUpdate.exe is taken from the program's own folder, whatever the current directory
+            ' is. The quotes keep an executable path with spaces as one argument.
+            ChildProcess.Start(Path.Combine(Application.StartupPath, "EzUpdate.exe"), "/C /PROG=EzTrends /APP=""EzTrends"" /IDIR=""" + Application.ExecutablePath + """", Nothing)
         End Sub
 #End Region
 

@@ -36,6 +36,8 @@ Public Class frmPreview
         AddHandler prtDoc.PrintPage, AddressOf pd_PrintPage
 
         prtDoc.DocumentName = "PrintScreen"
+        ' With no printer installed the page settings throw; the user is told and the preview closes.
+        Try
         With prtDoc.DefaultPageSettings
             .Landscape = True
             ' Each margin shrinks by a third using integer division, so a default 100 (hundredths
@@ -46,6 +48,9 @@ Public Class frmPreview
             .Margins.Bottom -= (.Margins.Bottom \ 3)
         End With
         prtDoc.Print()
+        Catch ex As System.Drawing.Printing.InvalidPrinterException
+            MessageBox.Show(ex.Message, "EzTrends")
+        End Try
 
     End Sub
 
@@ -65,7 +70,8 @@ Public Class frmPreview
             rect.Height = rect.Width * (bitMap.Height / bitMap.Width)
         End If
 
-        e.Graphics.DrawImage(bitMap, rect, bitMap.GetBounds(GraphicsUnit.Pixel), GraphicsUnit.Pixel)
+        ' The whole image into rect (Mono's printer page scales a pixel source rectangle by 100/72).
+        e.Graphics.DrawImage(bitMap, rect)
         myFont = New System.Drawing.Font("Arial", 10, System.Drawing.FontStyle.Regular)
         ' The date and notice go one line height below the image's bottom edge.
         e.Graphics.DrawString(Now.ToString & _

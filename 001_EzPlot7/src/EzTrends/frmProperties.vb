@@ -38,13 +38,11 @@ Public Class frmProperties
             ' The format of the complete path is "c:\file path\filename".
             Dim filePathName As String = dlgChangePath.FileName
 
-            ' Getting the file name from complete path by last "\" found in the path. 
-            Dim lastF As Integer = filePathName.LastIndexOf("\")
-            ' For "C:\Flights\F1.dat" this gives "F1.dat" and the folder "C:\Flights"; a file at a
-            ' drive root gives "C:" with no trailing backslash.
-            Dim fileName As String = filePathName.Substring(lastF + 1)
+            ' Getting the file name and its folder from the complete path.
+            ' For "C:\Flights\F1.dat" this gives "F1.dat" and the folder "C:\Flights".
+            Dim fileName As String = IO.Path.GetFileName(filePathName)
 
-            Dim newPath As String = filePathName.Substring(0, lastF)
+            Dim newPath As String = IO.Path.GetDirectoryName(filePathName)
 
             ' The comparison is case-sensitive, and the record can only be moved to another
             ' folder, never renamed.

@@ -147,9 +147,12 @@ Partial Public Class frmTrendsRange
         ' numbers (1234.6 gives "1235").
         If bln = True Then
             If cur_name.IndexOf("FF") <> -1 Or cur_name.IndexOf("USD") <> -1 Or cur_name.IndexOf("RFL") <> -1 Or cur_name.IndexOf("LFL") <> -1 Then
-                ' Fuel-flow values are formatted here only when fUnit is 0 (Lbs/Hr).
+                ' Fuel values carry one decimal when fUnit is 0 (tenths); other fuel units are
+                ' whole numbers.
                 If fUnit = 0 Then
                     valStr = Format(cur_val, "#0.0")
+                Else
+                    valStr = Format(cur_val, "#0")
                 End If
             Else
                 valStr = Format(cur_val, "#0.0")
@@ -264,9 +267,8 @@ Partial Public Class frmTrendsRange
             If sfd.ShowDialog(Me) <> DialogResult.OK Then
                 Return
             End If
-            ' The folder part of the chosen path, up to the last backslash, is kept as the next
-            ' export folder.
-            EZP.Prefs.ExportDir = sfd.FileName.Substring(0, sfd.FileName.LastIndexOf("\"))
+            ' The folder part of the chosen path is kept as the next export folder.
+            EZP.Prefs.ExportDir = Path.GetDirectoryName(sfd.FileName)
             EZP.Save()
             SaveTrendsData(sfd.FileName)
             MessageBox.Show("Flight Trends data exported to '" + sfd.FileName + "'", "Export Complete", MessageBoxButtons.OK, MessageBoxIcon.Information)

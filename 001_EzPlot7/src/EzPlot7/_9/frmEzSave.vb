@@ -149,7 +149,7 @@ Public Class frmEzSave
     End Sub
 
     Private Sub menuUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles menuUpdate.Click
-        ChildProcess.Start(".\EzUpdate.exe", "/C /PROG=EzTrends /APP=" & Chr(34) & "EzTrends" & Chr(34) & _
+        ChildProcess.Start(Path.Combine(Application.StartupPath, "EzUpdate.exe"), "/C /PROG=EzTrends /APP=" & Chr(34) & "EzTrends" & Chr(34) & _
             " /IDIR=" & Chr(34) & Application.ExecutablePath & Chr(34), Nothing)
     End Sub
 

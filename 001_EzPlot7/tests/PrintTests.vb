@@ -1,0 +1,76 @@
+Imports System.Drawing
+Imports System.Reflection
+
+''' <summary>
+''' File > Print (issue 13): a flight is loaded as from the command line, a view is opened from the
+''' menus, and File > Print captures it from the screen into the preview. The tests need no printer.
+''' </summary>
+Public Class PrintTests
+    Implements IDisposable
+
+    Private Sub LoadFlight()
+        FreshProgramFolder()
+        Dim dat As String = DataFile("single.dat")
+        frmEzSave1 = New frmEzSave
+        frmArchives1 = New frmArchives
+        frmArchives1.txtSource.Text = dat
+        NewDecomp = New Decomp
+        frmArchives1.Show()
+        frmArchives1.ExpandDatFile(dat)
+        frmArchives1.lstFlights.ClearSelected()
+        frmArchives1.lstFlights.SelectedIndex = 0
+        frmArchives1.CmdLoadFlight.PerformClick()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        If MainForm IsNot Nothing AndAlso RawData1 IsNot Nothing AndAlso Not RawData1.IsDisposed Then
+            GetType(frmMain).GetMethod("StartAction", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainForm, Nothing)
+        End If
+        frmArchives1?.Close()
+    End Sub
+
+    ''' <summary>File > Print; while the preview is up, keeps a copy of its picture and clicks a toolbar button.</summary>
+    Private Shared Function PrintAndClick(ByVal button As Func(Of frmPreview, ToolBarButton)) As Bitmap
+        Dim shown As Bitmap = Nothing
+        Using closer As New Timer With {.Interval = 100}
+            AddHandler closer.Tick, Sub()
+                                        For Each pv As frmPreview In Application.OpenForms.OfType(Of frmPreview)().ToList()
+                                            closer.Stop()
+                                            shown = New Bitmap(pv.picPreview.Image)
+                                            GetType(ToolBar).GetMethod("OnButtonClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(pv.ToolBar1, {New ToolBarButtonClickEventArgs(button(pv))})
+                                        Next
+                                    End Sub
+            closer.Start()
+            MainForm.menuFilePrint.PerformClick()
+        End Using
+        Return shown
+    End Function
+
+    <Fact>
+    Public Sub PrintPreviewsTheDataViewAsOnScreenAndCancelGivesItsBorderBack()
+        LoadFlight()
+        MainForm.menuSingleData.PerformClick()
+        Assert.True(MainForm.menuFilePrint.Enabled)
+        Dim shown As Bitmap = PrintAndClick(Function(pv) pv.tbCancel)
+        ' The whole borderless view: where the grid's first column header is, the picture is its teal.
+        Dim grid As DataGridView = RawData1.dgvCsvsheet
+        Assert.Equal(RawData1.Size, shown.Size)
+        Assert.Equal(Color.Teal.ToArgb(), shown.GetPixel(grid.Left + grid.Columns(0).Width - 6, grid.Top + 5).ToArgb())
+        Assert.Empty(Application.OpenForms.OfType(Of frmPreview)())
+        Assert.Equal(FormBorderStyle.Sizable, RawData1.FormBorderStyle)
+    End Sub
+
+    <Fact>
+    Public Sub PrintWithNoPrinterTellsTheUserAndTheProgramGoesOn()
+        ' No print server: Mono reads this on its first look for printers in the process.
+        Environment.SetEnvironmentVariable("CUPS_SERVER", "/nonexistent/cups.sock")
+        LoadFlight()
+        MainForm.menuSingleSummary.PerformClick()
+        Using w As New DialogWatcher
+            Assert.NotNull(PrintAndClick(Function(pv) pv.tbPrint))
+            Assert.Equal({"No printers are installed."}, w.Seen.ToArray())
+        End Using
+        Assert.Empty(Application.OpenForms.OfType(Of frmPreview)())
+        Assert.Equal(FormBorderStyle.Sizable, Summary1.FormBorderStyle)
+    End Sub
+End Class
