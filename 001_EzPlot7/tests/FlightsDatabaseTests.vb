@@ -224,7 +224,7 @@ Public Class FlightsDatabaseTests
         Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & StartDir & "EzTrends.mdb")
             cn.Open()
             Using cmd As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO FLTFILE (Data_File_ID, Flt_Info, Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime) " &
-                                                            "SELECT Data_File_ID, 'copy', Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime FROM FLTFILE WHERE Flt_Num = 103", cn)
+                                                            "SELECT Data_File_ID, Flt_Info, Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime FROM FLTFILE WHERE Flt_Num = 103", cn)
                 cmd.ExecuteNonQuery()
             End Using
         End Using

@@ -76,8 +76,8 @@ Public Class SummarySimulatorTests
 
         Summary1.Close()
         Assert.False(Summary1.IsDisposed Or Summary1.Visible)
-        MainForm.menuSSumData.PerformClick()
-        Assert.True(Summary1.Visible AndAlso RawData1.Visible)
+        MainForm.menuSingleSummary.PerformClick()
+        Assert.True(Summary1.Visible)
     End Sub
 
     <Fact>

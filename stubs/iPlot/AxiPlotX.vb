@@ -421,6 +421,11 @@ Namespace AxiPlotLibrary
         Private redrawPending As Boolean
 
         ''' <summary>Asks for one repaint however many parts change before it (points are added one by one).</summary>
+        Friend Sub Track(ByVal ch As iPlotChannelX, ByVal x As Double, ByVal y As Double)
+            AxisByName(xAxes, ch.XAxisName).Include(x)
+            AxisByName(yAxes, ch.YAxisName).Include(y)
+        End Sub
+
         Friend Sub RequestRedraw()
             If redrawPending Then Exit Sub
             redrawPending = True

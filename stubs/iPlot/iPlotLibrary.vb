@@ -137,12 +137,14 @@ Namespace iPlotLibrary
 
         Public Sub AddXY(ByVal x As Double, ByVal y As Double)
             Xs.Add(x) : Ys.Add(y) : Nulls.Add(False)
+            If Owner IsNot Nothing Then Owner.Track(Me, x, y)
             Changed()
         End Sub
 
         ''' <summary>A point with no value: it takes a point index and breaks the line; its Y reads back as 0.</summary>
         Public Sub AddXNull(ByVal x As Double)
             Xs.Add(x) : Ys.Add(0) : Nulls.Add(True)
+            If Owner IsNot Nothing Then Owner.Track(Me, x, Double.NaN)
             Changed()
         End Sub
 
@@ -180,7 +182,8 @@ Namespace iPlotLibrary
 
         Public Property Name As String = ""
         Public Property TitleShow As Boolean = True
-        Public Property TrackingEnabled As Boolean
+        ' A tracking axis widens its range to take in each point added on it.
+        Public Property TrackingEnabled As Boolean = True
         Public Property LabelsFormatStyle As TxiPlotTextFormat = TxiPlotTextFormat.iptfValue
         Public Property DateTimeFormat As String = "hh:mm:ss"
         Public Property LabelsPrecision As Integer = 0
@@ -209,6 +212,12 @@ Namespace iPlotLibrary
                 _span = value : ProgramSet = True : Changed()
             End Set
         End Property
+
+        Friend Sub Include(ByVal v As Double)
+            If Not TrackingEnabled OrElse Double.IsNaN(v) Then Return
+            If v < _min Then _span += _min - v : _min = v
+            If v > _min + _span Then _span = v - _min
+        End Sub
 
         Public ReadOnly Property Max As Double
             Get

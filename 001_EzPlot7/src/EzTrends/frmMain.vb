@@ -971,6 +971,7 @@ Namespace EzTrends
             Graph1.Plot()
             If RawData1.IsTwin Then RightGraph1.Plot()
             OptionGraph1.initPlot()
+            If LF_Graph1 IsNot Nothing Then LF_Graph1.initplot()
             Me.Cursor = Cursors.Default
         End Sub
 
@@ -983,6 +984,7 @@ Namespace EzTrends
             Graph1.Plot()
             If RawData1.IsTwin Then RightGraph1.Plot()
             OptionGraph1.initPlot()
+            If LF_Graph1 IsNot Nothing Then LF_Graph1.initplot()
             Me.Cursor = Cursors.Default
         End Sub
 
@@ -999,9 +1001,10 @@ Namespace EzTrends
 
 #Region " Help Update "
         Private Sub menuHelpUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuHelpUpdate.Click
-            ' EzUpdate.exe is taken from the program's own folder, whatever the current directory
-            ' is. The quotes keep an executable path with spaces as one argument.
-            ChildProcess.Start(Path.Combine(Application.StartupPath, "EzUpdate.exe"), "/C /PROG=EzTrends /APP=""EzTrends"" /IDIR=""" + Application.ExecutablePath + """", Nothing)
+            ' ".\EzUpdate.exe" is resolved against the current directory of the process. The
+            ' export dialog sets RestoreDirectory, so browsing there does not move it. The quotes
+            ' keep an executable path with spaces as one argument.
+            ChildProcess.Start(".\EzUpdate.exe", "/C /PROG=EzTrends /APP=""EzTrends"" /IDIR=""" + Application.ExecutablePath + """", Nothing)
         End Sub
 #End Region
 

@@ -294,7 +294,7 @@ def us_time(t):
 
 
 def expected_rows(rows, cols, order, start, repeats=None, twin=False):
-    """ReadRecord rows under en-US (the slips of Decomp included: twin RDIF leaves RE6 out)."""
+    """ReadRecord rows under en-US."""
     repeats = repeats or {}
     out = ["TIME," + ",".join(order)]
     t = start
@@ -306,7 +306,7 @@ def expected_rows(rows, cols, order, start, repeats=None, twin=False):
                      if k in row]
                 vals.append(vb_str(max(e) - min(e)))
             elif name == "RDIF":
-                e = [row["RE%d" % i] for i in range(1, 6)]
+                e = [row["RE%d" % i] for i in range(1, 7)]
                 vals.append(vb_str(max(e) - min(e)))
             elif name == "MARK":
                 vals.append({0: "", 1: "X"}[row[name]])
