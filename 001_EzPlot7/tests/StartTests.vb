@@ -29,6 +29,7 @@ Public Class StartTests
         Assert.False(EZP.Prefs.InitialRun)
         Assert.True(EZP.Prefs.notShowSplash)
 
+        Dim menusBefore As Integer = Application.OpenForms.OfType(Of frmEzSave).Count()
         Using w As New DialogWatcher
             Dim splash As New frmSplash
             splash.Show()
@@ -36,7 +37,7 @@ Public Class StartTests
             Assert.Empty(w.Seen)
             Assert.False(splash.Visible)
             Assert.True(frmEzSave1.Visible)
-            Assert.Equal(1, Application.OpenForms.OfType(Of frmEzSave).Count())
+            Assert.Equal(menusBefore + 1, Application.OpenForms.OfType(Of frmEzSave).Count())
             frmEzSave1.Dispose()
             splash.Dispose()
         End Using

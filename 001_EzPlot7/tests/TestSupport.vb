@@ -29,6 +29,7 @@ Public Module TestSupport
         WorkDir = Path.Combine(Path.GetTempPath(), "eztrends-test-" & Guid.NewGuid().ToString("N")) & "/"
         Directory.CreateDirectory(WorkDir)
         ApplicationDir = StartDir
+        PlotDB = False
         DataFolderDir = WorkDir & "Data/"
         Directory.CreateDirectory(DataFolderDir)
     End Sub

@@ -3,6 +3,9 @@ Namespace EzTrends
 Module FindProcess
     Function ByName(ByVal ProgramName As String) As Process()
         Try
+            ' Mono names every other managed process after the runtime; the program it runs is its first argument.
+            If Environment.OSVersion.Platform = PlatformID.Unix Then Return Process.GetProcesses().Where(Function(p) p.ProcessName = ProgramName OrElse _
+                (IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso IO.Path.GetFileNameWithoutExtension((IO.File.ReadAllText("/proc/" & p.Id & "/cmdline") & vbNullChar & vbNullChar).Split(vbNullChar)(1)) = ProgramName)).ToArray()
             Return Process.GetProcessesByName(ProgramName)
         Catch
         End Try
