@@ -134,6 +134,25 @@ Public Class MainWindowTests
     End Sub
 
     <Fact>
+    Public Sub ZoomBoxSurvivesAReplotAndZoomBackRestoresTheYRangesKeptForTheNextStart()
+        LoadFlights("single.dat", 0)
+        Dim chart As AxiPlotLibrary.AxiPlotX = Graph1.AxiPlotX1
+        Dim p As Rectangle = CType(chart.GetType().GetMethod("PlotRect", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, Nothing), Rectangle)
+        For Each m In {("OnMouseDown", p.Left + p.Width \ 4, p.Top + p.Height \ 10), ("OnMouseMove", p.Left + p.Width \ 2, p.Top + p.Height \ 3), ("OnMouseUp", p.Left + p.Width * 3 \ 4, p.Top + p.Height * 6 \ 10)}
+            GetType(Control).GetMethod(m.Item1, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, m.Item2, m.Item3, 0)})
+        Next
+        Dim zoomedX As Double = chart.XAxis(0).Min
+        Assert.NotEqual("800:1000:200:350", File.ReadAllText(StartDir & "Mlimit.CFG").Trim())
+        Using New OnForm(Of frmMAverageSelect)(Sub(f) f.cmdOK.PerformClick())
+            Graph1.btMove.PerformClick()
+        End Using
+        Assert.Equal(zoomedX, chart.XAxis(0).Min)
+        Graph1.btZoomBack.PerformClick()
+        Assert.Equal({800.0, 1000.0}, {chart.YAxis(0).Min, chart.YAxis(0).Span})
+        Assert.Equal("800:1000:200:350", File.ReadAllText(StartDir & "Mlimit.CFG").Trim())
+    End Sub
+
+    <Fact>
     Public Sub ConfigOptionOkReplotsSavesAndTheChoiceIsBackAfterARestart()
         LoadFlights("twin.dat", 0)
         Dim channels As Integer = OptionGraph1.AxiPlotX1.ChannelCount

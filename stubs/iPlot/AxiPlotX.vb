@@ -7,7 +7,8 @@
 ' (OnMouseMoveDataCursor), a drag on a movable limit in select mode moves it
 ' (OnLimitLine1PositionChange), any other drag is the zoom box (OnBeforeZoomBox, then the axes take
 ' the box, then OnYAxisMinChange/OnYAxisMinSpanChange), a click on a legend entry clicks the channel
-' (right button: OnPopupMenuChannel), and the toolbar buttons raise OnToolBarButtonClick.
+' (right button: OnPopupMenuChannel), and the toolbar buttons raise OnToolBarButtonClick. A Y axis
+' range changed by the program or by Resume raises OnYAxisMinChange/OnYAxisMinSpanChange as well.
 Imports System.ComponentModel
 Imports System.Drawing.Drawing2D
 Imports System.Drawing.Printing
@@ -334,7 +335,8 @@ Namespace AxiPlotLibrary
 
         ' ---- zoom memory for the toolbar's Resume ----
         Private Sub SaveViewOnce()
-            If savedView IsNot Nothing Then Exit Sub
+            ' A range the program set since the last save (e.g. its own zoom back) is the view to resume to.
+            If savedView IsNot Nothing AndAlso Not xAxes.Concat(yAxes).Any(Function(a) a.ProgramSet) Then Exit Sub
             For Each ax As iPlotAxisX In xAxes.Concat(yAxes)
                 ax.ProgramSet = False
             Next
@@ -352,6 +354,8 @@ Namespace AxiPlotLibrary
                 For i As Integer = 0 To all.Count - 1
                     all(i).SetRange(savedView(i)(0), savedView(i)(1))
                 Next
+                RaiseEvent OnYAxisMinChange(Me, New IiPlotXEvents_OnYAxisMinChangeEvent())
+                RaiseEvent OnYAxisMinSpanChange(Me, New IiPlotXEvents_OnYAxisMinSpanChangeEvent())
             End If
             savedView = Nothing
         End Sub
@@ -420,12 +424,21 @@ Namespace AxiPlotLibrary
         ' ---- painting ----
         Private redrawPending As Boolean
 
-        ''' <summary>Asks for one repaint however many parts change before it (points are added one by one).</summary>
+        ''' <summary>A point added widens its axes; a zoom of the user stops that until Resume.</summary>
         Friend Sub Track(ByVal ch As iPlotChannelX, ByVal x As Double, ByVal y As Double)
+            If savedView IsNot Nothing Then Exit Sub
             AxisByName(xAxes, ch.XAxisName).Include(x)
             AxisByName(yAxes, ch.YAxisName).Include(y)
         End Sub
 
+        ''' <summary>The program changed a Y axis range: it raises the events a zoom raises.</summary>
+        Friend Sub AxisSet(ByVal ax As iPlotAxisX, ByVal minChanged As Boolean)
+            If Not yAxes.Contains(ax) Then Exit Sub
+            If minChanged Then RaiseEvent OnYAxisMinChange(Me, New IiPlotXEvents_OnYAxisMinChangeEvent())
+            RaiseEvent OnYAxisMinSpanChange(Me, New IiPlotXEvents_OnYAxisMinSpanChangeEvent())
+        End Sub
+
+        ''' <summary>Asks for one repaint however many parts change before it (points are added one by one).</summary>
         Friend Sub RequestRedraw()
             If redrawPending Then Exit Sub
             redrawPending = True
@@ -708,6 +721,10 @@ Namespace AxiPlotLibrary
             Next
             RaiseEvent OnYAxisMinChange(Me, New IiPlotXEvents_OnYAxisMinChangeEvent())
             RaiseEvent OnYAxisMinSpanChange(Me, New IiPlotXEvents_OnYAxisMinSpanChangeEvent())
+            ' What the program's handlers set in answer (the mark axis pinned at 0) is part of the zoom.
+            For Each ax As iPlotAxisX In xAxes.Concat(yAxes)
+                ax.ProgramSet = False
+            Next
         End Sub
 
         ''' <summary>A click: a data point under it is clicked, then the data cursor goes there and is clicked.</summary>

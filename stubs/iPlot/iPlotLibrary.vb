@@ -200,7 +200,9 @@ Namespace iPlotLibrary
                 Return _min
             End Get
             Set(value As Double)
+                Dim moved As Boolean = (value <> _min)
                 _min = value : ProgramSet = True : Changed()
+                If moved AndAlso Owner IsNot Nothing Then Owner.AxisSet(Me, True)
             End Set
         End Property
 
@@ -209,7 +211,9 @@ Namespace iPlotLibrary
                 Return _span
             End Get
             Set(value As Double)
+                Dim moved As Boolean = (value <> _span)
                 _span = value : ProgramSet = True : Changed()
+                If moved AndAlso Owner IsNot Nothing Then Owner.AxisSet(Me, False)
             End Set
         End Property
 
