@@ -22,9 +22,7 @@ Public Class FlightsDatabaseTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If MainForm IsNot Nothing AndAlso RawData1 IsNot Nothing AndAlso Not RawData1.IsDisposed Then
-            GetType(frmMain).GetMethod("StartAction", Hidden).Invoke(MainForm, Nothing)
-        End If
+        CloseLoadedFlight()
         For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) TypeOf x Is frmTrendsRange OrElse TypeOf x Is frmDisplayFlights).ToList()
             f.Dispose()
         Next
@@ -254,36 +252,4 @@ Public Class FlightsDatabaseTests
         OpenScreen()
         Assert.Equal(10, Listed().Length)
     End Sub
-
-    ''' <summary>Answers the next file dialog (Mono's own form): types the path and clicks its button.</summary>
-    Private Class FileDialogAnswer
-        Implements IDisposable
-        Private ReadOnly fileName, button As String
-        Private WithEvents tick As New Timer With {.Interval = 50}
-
-        Public Sub New(ByVal fileName As String, ByVal button As String)
-            Me.fileName = fileName
-            Me.button = button
-            tick.Start()
-        End Sub
-
-        Private Shared Function All(ByVal c As Control) As IEnumerable(Of Control)
-            Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(All(k)))
-        End Function
-
-        Private Sub tick_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tick.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                Dim b As Button = All(f).OfType(Of Button).FirstOrDefault(Function(k) k.Text.Replace("&", "") = button)
-                If f.Visible AndAlso b IsNot Nothing Then
-                    tick.Stop()
-                    All(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                    b.PerformClick()
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tick.Dispose()
-        End Sub
-    End Class
 End Class

@@ -21,17 +21,14 @@ Public Class ImportTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If MainForm IsNot Nothing AndAlso RawData1 IsNot Nothing AndAlso Not RawData1.IsDisposed Then
-            GetType(frmMain).GetMethod("StartAction", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainForm, Nothing)
-        End If
-        frmArchives1.Close()
+        CloseFlights()
         File.Delete(StartDir & "palmUser.CFG")
         Thread.CurrentThread.CurrentCulture = culture
     End Sub
 
     ''' <summary>Picks a file the way a user does: opens the source kind with the dialog answered.</summary>
     Private Sub Open(ByVal kind As frmArchives.FileType, ByVal file As String)
-        Using New OpenDialogAnswer(file)
+        Using New FileDialogAnswer(file, "Open")
             frmArchives1.SelectDecompFile(kind)
         End Using
     End Sub
@@ -140,35 +137,4 @@ Public Class ImportTests
         Dim re As Integer() = Enumerable.Range(1, 6).Select(Function(i) CInt(row(Array.IndexOf(cols, "RE" & i)))).ToArray()
         Assert.Equal(re.Max() - re.Min(), CInt(row(Array.IndexOf(cols, "RDIF"))))
     End Sub
-
-    ''' <summary>Answers the next open dialog with a file name (Mono's dialog: a name box and an Open button).</summary>
-    Private Class OpenDialogAnswer
-        Implements IDisposable
-        Private ReadOnly fileName As String
-        Private WithEvents tick As New System.Windows.Forms.Timer With {.Interval = 50}
-
-        Public Sub New(ByVal fileName As String)
-            Me.fileName = fileName
-            tick.Start()
-        End Sub
-
-        Private Shared Function All(ByVal c As Control) As IEnumerable(Of Control)
-            Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(All(k)))
-        End Function
-
-        Private Sub tick_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tick.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                Dim open As Button = All(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Open")
-                If f.Visible AndAlso open IsNot Nothing Then
-                    tick.Stop()
-                    All(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                    open.PerformClick()
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tick.Dispose()
-        End Sub
-    End Class
 End Class

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Lean find (issue 12): flight 102 of single.dat is loaded as from the command line, Data >
 ''' "Analyze Lean Find Data" opens frmLFData, the plot is zoomed to the leaning sweep (records 40-85)
@@ -12,17 +10,11 @@ Public Class LeanFindTests
     Private lf As frmLFData
 
     Private Sub OpenLeanFind(Optional ByVal seconds As Boolean = False, Optional ByVal restart As Boolean = False)
-        If Not restart Then FreshProgramFolder()
-        Dim dat As String = DataFile("single.dat")
-        frmEzSave1 = New frmEzSave ' as processCmdLine does for a file on the command line
-        frmArchives1 = New frmArchives
-        frmArchives1.txtSource.Text = dat
-        NewDecomp = New Decomp
-        frmArchives1.Show()
-        frmArchives1.ExpandDatFile(dat)
-        frmArchives1.lstFlights.ClearSelected() ' the list comes up with the last flight selected
-        frmArchives1.lstFlights.SelectedIndex = 1
-        frmArchives1.CmdLoadFlight.PerformClick()
+        If restart Then
+            LoadFlightsKeepingTheProgramFolder("single.dat", 1)
+        Else
+            LoadFlights("single.dat", 1)
+        End If
         If seconds Then MainForm.menuSeconds.PerformClick()
         MainForm.mnuLFData.PerformClick()
         lf = MainForm.MdiChildren.OfType(Of frmLFData)().Single()
@@ -37,10 +29,7 @@ Public Class LeanFindTests
 
     ''' <summary>Closes the flight the way File > Import does, so the next test builds a new window.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
-        If MainForm IsNot Nothing AndAlso RawData1 IsNot Nothing AndAlso Not RawData1.IsDisposed Then
-            GetType(frmMain).GetMethod("StartAction", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainForm, Nothing)
-        End If
-        frmArchives1?.Close()
+        CloseFlights()
         frmEzSave1?.Dispose() ' closing the flight list shows the start menu
         ShowSeconds = False
     End Sub
@@ -78,7 +67,7 @@ Public Class LeanFindTests
             lf.tbCustName.Text = "Jane Pilot"
             lf.tbACType.Text = "Bonanza A36"
             target = WorkDir & "Flt102_LF.xls"
-            Using New SaveDialogAnswer(target)
+            Using New FileDialogAnswer(target, "Save")
                 lf.btnExport.PerformClick()
             End Using
             Assert.Equal({"Flight data exported to '" & target & "'"}, w.Seen)
@@ -113,35 +102,4 @@ Public Class LeanFindTests
         Assert.Equal("", lf.tbPeakOrder.Text)
         Assert.False(lf.LF_Data.Visible)
     End Sub
-
-    ''' <summary>Answers the next save dialog with a file name (Mono's dialog is a form with a name box and a Save button).</summary>
-    Private Class SaveDialogAnswer
-        Implements IDisposable
-        Private ReadOnly fileName As String
-        Private WithEvents tick As New Timer With {.Interval = 50}
-
-        Public Sub New(ByVal fileName As String)
-            Me.fileName = fileName
-            tick.Start()
-        End Sub
-
-        Private Shared Function All(ByVal c As Control) As IEnumerable(Of Control)
-            Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(All(k)))
-        End Function
-
-        Private Sub tick_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tick.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                Dim save As Button = All(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
-                If f.Visible AndAlso save IsNot Nothing Then
-                    tick.Stop()
-                    All(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                    save.PerformClick()
-                End If
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tick.Dispose()
-        End Sub
-    End Class
 End Class

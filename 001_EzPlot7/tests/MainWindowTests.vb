@@ -9,49 +9,29 @@ Imports System.Reflection
 Public Class MainWindowTests
     Implements IDisposable
 
+    ''' <summary>TestSupport.LoadFlights with no Y ranges kept from an earlier start, in a main window of a set size.</summary>
     Private Sub LoadFlights(ByVal name As String, ByVal ParamArray indexes As Integer())
-        FreshProgramFolder()
         File.Delete(StartDir & "Mlimit.CFG")
-        Dim dat As String = DataFile(name)
-        frmEzSave1 = New frmEzSave
-        frmArchives1 = New frmArchives
-        frmArchives1.txtSource.Text = dat
-        NewDecomp = New Decomp
-        frmArchives1.Show()
-        frmArchives1.ExpandDatFile(dat)
-        frmArchives1.lstFlights.ClearSelected()
-        For Each i As Integer In indexes
-            frmArchives1.lstFlights.SetSelected(i, True)
-        Next
-        frmArchives1.CmdLoadFlight.PerformClick()
+        TestSupport.LoadFlights(name, indexes)
         MainForm.ClientSize = New Size(1000, 800)
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If MainForm IsNot Nothing AndAlso RawData1 IsNot Nothing AndAlso Not RawData1.IsDisposed Then
-            GetType(frmMain).GetMethod("StartAction", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainForm, Nothing)
-        End If
-        frmArchives1?.Close()
+        CloseFlights()
     End Sub
 
     ''' <summary>Runs act on the next shown form of type T (a modal dialog the program opens), once.</summary>
     Private Class OnForm(Of T As Form)
-        Implements IDisposable
+        Inherits FormWatcher
         Private ReadOnly act As Action(Of T)
-        Private WithEvents tick As New Timer With {.Interval = 50}
         Public Sub New(ByVal act As Action(Of T))
             Me.act = act
-            tick.Start()
         End Sub
-        Private Sub tick_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tick.Tick
-            Dim f As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(x) x.Visible)
-            If f IsNot Nothing Then
-                tick.Stop()
-                act(f)
+        Protected Overrides Sub Look(ByVal f As Form)
+            If TypeOf f Is T Then
+                StopLooking()
+                act(DirectCast(f, T))
             End If
-        End Sub
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tick.Dispose()
         End Sub
     End Class
 
@@ -179,7 +159,7 @@ Public Class MainWindowTests
         LoadFlights("single.dat", 2)
         Dim target As String = WorkDir & "out/Flt103.csv"
         Directory.CreateDirectory(WorkDir & "out")
-        Using w As New DialogWatcher, s As New SaveAnswer(target)
+        Using w As New DialogWatcher, s As New FileDialogAnswer(target, "Save")
             ToolBarClick(8)
             Assert.Contains("Flight data exported to '" & target & "'", w.Seen)
         End Using
@@ -210,33 +190,6 @@ Public Class MainWindowTests
         Assert.Equal(second - 10, RawData1.GetStarIndexArr(0))
         Assert.Equal(e1(10), Graph1.AxiPlotX1.Channel(0).DataY(0))
     End Sub
-
-    ''' <summary>Answers the next save dialog with a file name (Mono's dialog: a name box and a Save button).</summary>
-    Private Class SaveAnswer
-        Implements IDisposable
-        Private ReadOnly fileName As String
-        Private WithEvents tick As New Timer With {.Interval = 50}
-        Public Sub New(ByVal fileName As String)
-            Me.fileName = fileName
-            tick.Start()
-        End Sub
-        Private Shared Function All(ByVal c As Control) As IEnumerable(Of Control)
-            Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(All(k)))
-        End Function
-        Private Sub tick_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tick.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                Dim save As Button = All(f).OfType(Of Button).FirstOrDefault(Function(b) b.Text.Replace("&", "") = "Save")
-                If f.Visible AndAlso save IsNot Nothing Then
-                    tick.Stop()
-                    All(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
-                    save.PerformClick()
-                End If
-            Next
-        End Sub
-        Public Sub Dispose() Implements IDisposable.Dispose
-            tick.Dispose()
-        End Sub
-    End Class
 
     <Fact>
     Public Sub FlightDescriptionListsTheLoadedFlights()

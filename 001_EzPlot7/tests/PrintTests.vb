@@ -13,25 +13,8 @@ Public Class PrintTests
         Environment.SetEnvironmentVariable("CUPS_SERVER", "/nonexistent/cups.sock")
     End Sub
 
-    Private Sub LoadFlight()
-        FreshProgramFolder()
-        Dim dat As String = DataFile("single.dat")
-        frmEzSave1 = New frmEzSave
-        frmArchives1 = New frmArchives
-        frmArchives1.txtSource.Text = dat
-        NewDecomp = New Decomp
-        frmArchives1.Show()
-        frmArchives1.ExpandDatFile(dat)
-        frmArchives1.lstFlights.ClearSelected()
-        frmArchives1.lstFlights.SelectedIndex = 0
-        frmArchives1.CmdLoadFlight.PerformClick()
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        If MainForm IsNot Nothing AndAlso RawData1 IsNot Nothing AndAlso Not RawData1.IsDisposed Then
-            GetType(frmMain).GetMethod("StartAction", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainForm, Nothing)
-        End If
-        frmArchives1?.Close()
+        CloseFlights()
     End Sub
 
     ''' <summary>File > Print; while the preview is up, keeps a copy of its picture and clicks a toolbar button.</summary>
@@ -53,7 +36,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub PrintPreviewsTheDataViewAsOnScreenAndCancelGivesItsBorderBack()
-        LoadFlight()
+        LoadFlights("single.dat", 0)
         MainForm.menuSingleData.PerformClick()
         Assert.True(MainForm.menuFilePrint.Enabled)
         Dim shown As Bitmap = PrintAndClick(Function(pv) pv.tbCancel)
@@ -67,7 +50,7 @@ Public Class PrintTests
 
     <Fact>
     Public Sub PrintWithNoPrinterTellsTheUserAndTheProgramGoesOn()
-        LoadFlight()
+        LoadFlights("single.dat", 0)
         MainForm.menuSingleSummary.PerformClick()
         Using w As New DialogWatcher
             Assert.NotNull(PrintAndClick(Function(pv) pv.tbPrint))

@@ -3,13 +3,6 @@
 ''' menu's Browse.
 ''' </summary>
 Public Class StartTests
-    Private Shared Sub Pump(ByVal ms As Integer)
-        Dim t As DateTime = Now.AddMilliseconds(ms)
-        Do While Now < t
-            Application.DoEvents()
-        Loop
-    End Sub
-
     <Fact>
     Public Sub FirstStartAsksForHelpOnceThenDoNotShowGoesStraightToTheStartMenu()
         FreshProgramFolder()

@@ -10,32 +10,8 @@ Imports System.Reflection
 Public Class SummarySimulatorTests
     Implements IDisposable
 
-    Private Sub LoadFlight(ByVal name As String, ByVal index As Integer)
-        FreshProgramFolder()
-        Dim dat As String = DataFile(name)
-        frmEzSave1 = New frmEzSave
-        frmArchives1 = New frmArchives
-        frmArchives1.txtSource.Text = dat
-        NewDecomp = New Decomp
-        frmArchives1.Show()
-        frmArchives1.ExpandDatFile(dat)
-        frmArchives1.lstFlights.ClearSelected()
-        frmArchives1.lstFlights.SelectedIndex = index
-        frmArchives1.CmdLoadFlight.PerformClick()
-    End Sub
-
     Public Sub Dispose() Implements IDisposable.Dispose
-        If MainForm IsNot Nothing AndAlso RawData1 IsNot Nothing AndAlso Not RawData1.IsDisposed Then
-            GetType(frmMain).GetMethod("StartAction", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainForm, Nothing)
-        End If
-        frmArchives1?.Close()
-    End Sub
-
-    Private Shared Sub Pump(ByVal ms As Integer, Optional ByVal until As Func(Of Boolean) = Nothing)
-        Dim t As DateTime = Now.AddMilliseconds(ms)
-        Do While Now < t AndAlso (until Is Nothing OrElse Not until())
-            Application.DoEvents()
-        Loop
+        CloseFlights()
     End Sub
 
     Private Shared Function Column(ByVal name As String) As Double()
@@ -45,6 +21,13 @@ Public Class SummarySimulatorTests
     ''' <summary>A user's click on a control: a Run check-button toggles, then Click is raised.</summary>
     Private Shared Sub ClickOn(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Run, then Run again to stop once until() holds (after 3 s at the most).</summary>
+    Private Shared Sub PlayUntil(ByVal btnRun As Control, ByVal until As Func(Of Boolean))
+        ClickOn(btnRun)
+        Pump(3000, until)
+        ClickOn(btnRun)
     End Sub
 
     Private Shared Function Leds(ByVal led As GALDALOR.Instruments.LED.LED) As String
@@ -59,7 +42,7 @@ Public Class SummarySimulatorTests
 
     <Fact>
     Public Sub SingleSummaryShowsTheFlightAgainstItsDataAndComesBackAfterItsCloseButton()
-        LoadFlight("single.dat", 0)
+        LoadFlights("single.dat", 0)
         MainForm.menuSingleSummary.PerformClick()
         Dim grid As DataGridView = Summary1.SummarySheet
         Assert.True(Summary1.Visible)
@@ -82,7 +65,7 @@ Public Class SummarySimulatorTests
 
     <Fact>
     Public Sub EngineTypeFlipsTheCylinderRows()
-        LoadFlight("single4.dat", 0)
+        LoadFlights("single4.dat", 0)
         MainForm.menuSingleSummary.PerformClick()
         Assert.Equal({40, 80}, {Summary1.Panel1.Top, Summary1.Panel2.Top})
         MainForm.menuContinental.PerformClick()
@@ -94,7 +77,7 @@ Public Class SummarySimulatorTests
 
     <Fact>
     Public Sub CrewAndWeatherAreSavedToTheFlightsRow()
-        LoadFlight("single.dat", 2)
+        LoadFlights("single.dat", 2)
         MainForm.menuSingleSummary.PerformClick()
         Dim shown As New List(Of String)
         Dim answer As New Timer With {.Interval = 100}
@@ -118,7 +101,7 @@ Public Class SummarySimulatorTests
 
     <Fact>
     Public Sub TwinSummarySplitsTheEnginesAndComesBackAfterItsCloseButton()
-        LoadFlight("twin.dat", 0)
+        LoadFlights("twin.dat", 0)
         MainForm.MenuTwinSummary.PerformClick()
         Dim le1 As Double() = Column("LE1"), re1 As Double() = Column("RE1")
         Assert.Equal("LE1", SummaryTwin1.SummarySheet.Columns(1).HeaderText)
@@ -138,13 +121,11 @@ Public Class SummarySimulatorTests
 
     <Fact>
     Public Sub SingleSimulatorPlaysStepsAndFollowsTheCursor()
-        LoadFlight("single.dat", 0)
+        LoadFlights("single.dat", 0)
         MainForm.menuViewSimulator.PerformClick()
         Dim sim As SingleSim = Application.OpenForms.OfType(Of SingleSim).Single()
         Dim e1 As Double() = Column("E1"), c1 As Double() = Column("C1"), e2 As Double() = Column("E2"), rpm As Double() = Column("RPM")
-        ClickOn(sim.btnRun)
-        Pump(3000, Function() sim.rec_idx >= 2)
-        ClickOn(sim.btnRun)
+        PlayUntil(sim.btnRun, Function() sim.rec_idx >= 2)
         Dim r As Integer = sim.rec_idx - 1
         Assert.Equal("Run", sim.btnRun.Text)
         Assert.Equal({e1(r), c1(r), rpm(r)}, {CDbl(sim.txtEGT.Text), CDbl(sim.txtCHT.Text), CDbl(sim.txtRPM.Text)})
@@ -165,13 +146,11 @@ Public Class SummarySimulatorTests
 
     <Fact>
     Public Sub NrmRightAfterTheLastRecordTakesABaseline()
-        LoadFlight("single.dat", 0)
+        LoadFlights("single.dat", 0)
         MainForm.menuViewSimulator.PerformClick()
         Dim sim As SingleSim = Application.OpenForms.OfType(Of SingleSim).Single()
         sim.btnBackward.PerformClick() ' wraps to the last record
-        ClickOn(sim.btnRun)
-        Pump(3000, Function() sim.rec_idx <> sim.total_rec - 1)
-        ClickOn(sim.btnRun)
+        PlayUntil(sim.btnRun, Function() sim.rec_idx <> sim.total_rec - 1)
         sim.btnNRM.PerformClick()
         Assert.Equal("NRM", sim.lblMode.Text)
         Assert.Equal(New String("#"c, 10) & New String("o"c, 9), Leds(sim.Led1))
@@ -179,13 +158,11 @@ Public Class SummarySimulatorTests
 
     <Fact>
     Public Sub TwinSimulatorPlaysBothEngines()
-        LoadFlight("twin.dat", 0)
+        LoadFlights("twin.dat", 0)
         MainForm.menuViewSimulator.PerformClick()
         Dim sim As TwinSim = Application.OpenForms.OfType(Of TwinSim).Single()
         Dim le1 As Double() = Column("LE1"), lc1 As Double() = Column("LC1"), re6 As Double() = Column("RE6"), rc6 As Double() = Column("RC6")
-        ClickOn(sim.btnRun)
-        Pump(3000, Function() sim.rec_idx >= 2)
-        ClickOn(sim.btnRun)
+        PlayUntil(sim.btnRun, Function() sim.rec_idx >= 2)
         Dim r As Integer = sim.rec_idx - 1
         Assert.Equal({le1(r), lc1(r)}, {CDbl(sim.LEGT.Text), CDbl(sim.LCHT.Text)})
         Assert.Equal(PColumn(le1(r), lc1(r)), Leds(sim.LLed1))

@@ -53,34 +53,128 @@ Public Module TestSupport
         End Using
         Return dt
     End Function
+
+    ''' <summary>
+    ''' Loads flights of tests/data/name into a fresh program folder, as processCmdLine does for a file
+    ''' on the command line: frmArchives lists the file's flights, the ones at indexes are selected
+    ''' and Load is clicked.
+    ''' </summary>
+    Public Sub LoadFlights(ByVal name As String, ByVal ParamArray indexes As Integer())
+        FreshProgramFolder()
+        LoadFlightsKeepingTheProgramFolder(name, indexes)
+    End Sub
+
+    ''' <summary>LoadFlights on the program folder as it is, as a new start of the program finds it.</summary>
+    Public Sub LoadFlightsKeepingTheProgramFolder(ByVal name As String, ByVal ParamArray indexes As Integer())
+        Dim dat As String = DataFile(name)
+        frmEzSave1 = New frmEzSave
+        frmArchives1 = New frmArchives
+        frmArchives1.txtSource.Text = dat
+        NewDecomp = New Decomp
+        frmArchives1.Show()
+        frmArchives1.ExpandDatFile(dat)
+        frmArchives1.lstFlights.ClearSelected() ' the list comes up with the last flight selected
+        For Each i As Integer In indexes
+            frmArchives1.lstFlights.SetSelected(i, True)
+        Next
+        frmArchives1.CmdLoadFlight.PerformClick()
+    End Sub
+
+    ''' <summary>Closes the loaded flight, if any, the way File > Import does (frmMain.StartAction).</summary>
+    Public Sub CloseLoadedFlight()
+        If MainForm IsNot Nothing AndAlso RawData1 IsNot Nothing AndAlso Not RawData1.IsDisposed Then
+            GetType(frmMain).GetMethod("StartAction", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(MainForm, Nothing)
+        End If
+    End Sub
+
+    ''' <summary>What a test that loaded flights leaves for the next: no flight loaded, no flight list.</summary>
+    Public Sub CloseFlights()
+        CloseLoadedFlight()
+        frmArchives1?.Close()
+    End Sub
+
+    ''' <summary>Lets the program's timers and messages run for ms milliseconds, or until until() holds.</summary>
+    Public Sub Pump(ByVal ms As Integer, Optional ByVal until As Func(Of Boolean) = Nothing)
+        Dim t As DateTime = Now.AddMilliseconds(ms)
+        Do While Now < t AndAlso (until Is Nothing OrElse Not until())
+            Application.DoEvents()
+        Loop
+    End Sub
 End Module
+
+''' <summary>
+''' Looks at the program's forms while a test runs (the program's modal dialogs hold the test's own
+''' code until they close): every 50 ms, Look sees each visible form, until StopLooking or Dispose.
+''' </summary>
+Public MustInherit Class FormWatcher
+    Implements IDisposable
+
+    Private WithEvents tick As New Timer With {.Interval = 50}
+
+    Protected Sub New()
+        tick.Start()
+    End Sub
+
+    Protected MustOverride Sub Look(ByVal f As Form)
+
+    Protected Sub StopLooking()
+        tick.Stop()
+    End Sub
+
+    Private Sub tick_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tick.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Visible).ToList()
+            If tick.Enabled Then Look(f)
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        tick.Dispose()
+    End Sub
+End Class
 
 ''' <summary>
 ''' Answers the program's modal message boxes while a test runs: each box's text is kept in Seen,
 ''' and it is closed with the next answer queued in Answers (OK/Yes when none is queued).
 ''' </summary>
 Public Class DialogWatcher
-    Implements IDisposable
+    Inherits FormWatcher
 
     Public ReadOnly Seen As New List(Of String)
     Public ReadOnly Answers As New Queue(Of DialogResult)
-    Private WithEvents tick As New Timer With {.Interval = 50}
 
-    Public Sub New()
-        tick.Start()
+    Protected Overrides Sub Look(ByVal f As Form)
+        Dim textField As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+        If textField IsNot Nothing Then
+            Seen.Add(CStr(textField.GetValue(f)))
+            f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
+        End If
+    End Sub
+End Class
+
+''' <summary>
+''' Answers the next file dialog while a test runs. Mono's dialog is a form of its own: the file name
+''' goes into its name box (the editable ComboBox), then its button (buttonText: "Open", "Save") is clicked.
+''' </summary>
+Public Class FileDialogAnswer
+    Inherits FormWatcher
+
+    Private ReadOnly fileName, buttonText As String
+
+    Public Sub New(ByVal fileName As String, ByVal buttonText As String)
+        Me.fileName = fileName
+        Me.buttonText = buttonText
     End Sub
 
-    Private Sub tick_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tick.Tick
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            Dim textField As FieldInfo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
-            If textField IsNot Nothing AndAlso f.Visible Then
-                Seen.Add(CStr(textField.GetValue(f)))
-                f.DialogResult = If(Answers.Count > 0, Answers.Dequeue(), DialogResult.OK)
-            End If
-        Next
-    End Sub
+    Private Shared Function All(ByVal c As Control) As IEnumerable(Of Control)
+        Return c.Controls.Cast(Of Control).SelectMany(Function(k) {k}.Concat(All(k)))
+    End Function
 
-    Public Sub Dispose() Implements IDisposable.Dispose
-        tick.Dispose()
+    Protected Overrides Sub Look(ByVal f As Form)
+        Dim b As Button = All(f).OfType(Of Button).FirstOrDefault(Function(k) k.Text.Replace("&", "") = buttonText)
+        If b IsNot Nothing Then
+            StopLooking()
+            All(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = fileName
+            b.PerformClick()
+        End If
     End Sub
 End Class
