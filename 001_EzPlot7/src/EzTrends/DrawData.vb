@@ -72,6 +72,12 @@ Public Class DrawData
             Return CLng(Math.Round(time_arr_s(CInt(idx))))
         End Get
     End Property
+    ' The time on the plots' X axis: seconds with ShowSeconds, else GetTIME.
+    Friend ReadOnly Property GetPlotTime(ByVal idx As Long) As Double
+        Get
+            Return If(ShowSeconds, GetTimeS(idx), GetTIME(idx))
+        End Get
+    End Property
     Public Property GetVariables(ByVal idx As Integer) As data_struct
         Get
             If Not twinEngine Then
@@ -678,7 +684,7 @@ Public Class DrawData
     ''' </summary>
     Public Function getDataIndex(ByVal TimeVal As Double) As Integer
         For i As Integer = 0 To total_rec - 1
-            If TimeVal <= If(ShowSeconds, GetTimeS(i), GetTIME(i)) Then Return i
+            If TimeVal <= GetPlotTime(i) Then Return i
         Next
         Return -1 'index not found
     End Function
@@ -953,10 +959,10 @@ Public Class DrawData
         rec_count = Me.dgvCsvsheet.Rows.Count
         If Not AddFlight Then
             For i = 0 To rec_count - 1
-                If If(ShowSeconds, RawData1.GetTimeS(i), RawData1.GetTIME(i)) = x_value Then
+                If RawData1.GetPlotTime(i) = x_value Then
                     idx = i
                     Exit For
-                ElseIf If(ShowSeconds, RawData1.GetTimeS(i), RawData1.GetTIME(i)) <= x_value AndAlso If(ShowSeconds, RawData1.GetTimeS(i + 1), RawData1.GetTIME(i + 1)) >= x_value Then
+                ElseIf RawData1.GetPlotTime(i) <= x_value AndAlso RawData1.GetPlotTime(i + 1) >= x_value Then
                     idx = i + 1
                     Exit For
                 End If

@@ -338,13 +338,10 @@ Public Class frmAction
         Dim local_telveria_file As String
         Dim local_telveria_file_path As String
 
-        Dim temp_index As Integer
-
         Dim rst, test_rst As DataRow
         Dim bExistSameFltInfo As Boolean
 
         'separate local_telveria_file and local_telveria_file_path
-        temp_index = dataFile.LastIndexOf("\")
         local_telveria_file = Path.GetFileName(dataFile)
         local_telveria_file_path = Path.GetDirectoryName(dataFile)
 

@@ -76,7 +76,6 @@ Public Class frmArchives
         Dim cur_aircraft_id As Integer
         ' dataFile is expected to be a full path. The file name becomes File_Name and its folder
         ' becomes File_Path. For example "X\N1\R1.JPI" gives "X\N1" and "R1.JPI".
-        Dim folder_word_position As Integer = dataFile.LastIndexOf("\")
         Dim local_filename As String = Path.GetFileName(dataFile)
         Dim local_folder As String = Path.GetDirectoryName(dataFile)
         Dim local_aircraft_name As String = AircraftName
@@ -807,8 +806,6 @@ Public Class frmArchives
             ' Swaps the extension. For example "X\R1.PDB" becomes "X\R1.JPI". The .JPI with the
             ' same base name next to the .PDB is moved, not copied.
             jpiFile = pdbFile.Substring(0, number) & ".JPI"
-
-            number = jpiFile.LastIndexOf("\")
 
             Dataname = NewDecomp.Get_AircraftID
 

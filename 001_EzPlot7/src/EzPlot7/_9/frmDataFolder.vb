@@ -46,8 +46,8 @@ Namespace EzPlot7._9
                 MessageBox.Show("The folder does not exist.")
                 Return
             End If
-            DataFolderDir = txtFolder.Text
-            File.WriteAllText(ApplicationDir & "DataFolder.CFG", DataFolderDir & vbCrLf)
+            File.WriteAllText(ApplicationDir & "DataFolder.CFG", txtFolder.Text & vbCrLf)
+            setDataFolder()
             Me.DialogResult = DialogResult.OK
         End Sub
     End Class
