@@ -217,7 +217,7 @@ Public Class FlightsDatabaseTests
     <Fact>
     Public Sub UpdateStoresFolderFilesDropsRowsOfMissingFilesAndMergesDuplicatesAndItHoldsAfterARestart()
         Directory.CreateDirectory(WorkDir & "scan/sub")
-        PphFile(WorkDir & "scan/sub/N4.telveria")
+        PphFile(WorkDir & "scan/sub/N4.TELVERIA")
         File.Delete(WorkDir & "single4.dat")
         Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & StartDir & "EzTrends.mdb")
             cn.Open()
@@ -234,8 +234,8 @@ Public Class FlightsDatabaseTests
         u.chkRetrieve.Checked = True
         u.btnUpdate.PerformClick()
 
-        Assert.Equal("single.dat,twin.dat,N4.telveria", Nums("SELECT File_Name FROM DATAFILE ORDER BY Data_File_ID"))
-        Assert.Equal(WorkDir & "scan/sub", Nums("SELECT File_Path FROM DATAFILE WHERE File_Name = 'N4.telveria'"))
+        Assert.Equal("single.dat,twin.dat,N4.TELVERIA", Nums("SELECT File_Name FROM DATAFILE ORDER BY Data_File_ID"))
+        Assert.Equal(WorkDir & "scan/sub", Nums("SELECT File_Path FROM DATAFILE WHERE File_Name = 'N4.TELVERIA'"))
         Assert.Equal("7,8,21,22,101,102,103", Nums("SELECT Flt_Num FROM FLTFILE ORDER BY Flt_Num"))
         OpenScreen()
         Assert.Equal({"N12345", "Flt#101-", "Flt#102-", "Flt#103-", "N4CYL", "N4PPH", "Flt#7-", "Flt#8-", "N760TW", "Flt#21-", "Flt#22-"}, Listed())

@@ -63,6 +63,20 @@ Public Class SummarySimulatorTests
         Assert.True(Summary1.Visible)
     End Sub
 
+    ''' <summary>The data grid gets its window only now, 114 (twin 104) px high, after the load's cursor set its row.</summary>
+    <Theory>
+    <InlineData("single.dat")>
+    <InlineData("twin.dat")>
+    Public Sub SummaryAndDataAsTheFirstViewAfterLoadShowsBothAndGoesOn(ByVal name As String)
+        LoadFlights(name, 0)
+        MainForm.ClientSize = New Size(800, 484)
+        Dim item As MenuItem = If(name = "twin.dat", MainForm.menuTSumData, MainForm.menuSSumData)
+        item.PerformClick()
+        Pump(300)
+        Assert.True(If(name = "twin.dat", SummaryTwin1, CType(Summary1, Form)).Visible)
+        Assert.True(RawData1.Visible AndAlso RawData1.dgvCsvsheet.IsHandleCreated)
+    End Sub
+
     <Fact>
     Public Sub EngineTypeFlipsTheCylinderRows()
         LoadFlights("single4.dat", 0)

@@ -561,8 +561,9 @@ Module Module2
                 RawData1.dgvCsvsheet.Rows(i).Selected = False
             End If
         Next i
-        ' Mono's FirstDisplayedScrollingRowIndex does not scroll; making the row current does.
-        RawData1.dgvCsvsheet.CurrentCell = RawData1.dgvCsvsheet.Rows(idx).Cells(0)
+        ' Mono's FirstDisplayedScrollingRowIndex does not scroll; making the row current does, once
+        ' the grid has its window (Mono's grid fails to create it around a current row out of view).
+        If RawData1.dgvCsvsheet.IsHandleCreated Then RawData1.dgvCsvsheet.CurrentCell = RawData1.dgvCsvsheet.Rows(idx).Cells(0)
         If (idx - 5 > 0) Then
             RawData1.dgvCsvsheet.FirstDisplayedScrollingRowIndex = idx - 5
         Else

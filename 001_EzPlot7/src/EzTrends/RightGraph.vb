@@ -62,8 +62,7 @@ Public Class RightGraph
         AxiPlotX1.RemoveAllChannels()
 
         plot_title = getPlotTitle()
-        plot_title = "Right Engine  " & plot_title
-        Me.AxiPlotX1.TitleText = plot_title
+        Me.AxiPlotX1.TitleText = "Right Engine  " & plot_title
 
         displayHobs(Me.AxiPlotX1, "right")
 

@@ -1832,7 +1832,8 @@ Public Class frmDisplayFlights
         Dim strFile As String
         Dim strDir As String
 
-        For Each strFile In System.IO.Directory.GetFiles(rootDirectory, SearchString)
+        ' The extension is matched in any case, as Windows does (Mono's GetFiles pattern is case-sensitive).
+        For Each strFile In Array.FindAll(System.IO.Directory.GetFiles(rootDirectory), Function(f) LCase(f) Like SearchString)
             txtCheck.Text = "Expand File: " & strFile
             txtCheck.Refresh()
 

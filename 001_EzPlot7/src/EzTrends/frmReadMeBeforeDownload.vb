@@ -19,6 +19,8 @@ Public Class frmReadMeBeforeDownload
 
     Private Sub frmReadMeBeforeDownload_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim notShow As Boolean = EZP.Prefs.notShowReadMe
+        ' The designed client height: Mono takes a caption's height off it (ControlBox is set before the border).
+        Me.ClientSize = New System.Drawing.Size(Me.ClientSize.Width, 133)
 
         If notShow = True Then
             ' These keep the suppressed form from flashing on screen before it closes.

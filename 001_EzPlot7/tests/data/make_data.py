@@ -1,7 +1,7 @@
 #!/usr/bin/env python3
 """Makes the engine-monitor flight files the EzTrends tries and tests read (run: python3 make_data.py).
 
-Format as Decomp.vb reads it (see /work/shared/notes/data-intake.md §1.3): "$X,...*HH" CRLF header lines up to $L,
+Format as 001_EzPlot7/src/EzTrends/Decomp.vb reads it: "$X,...*HH" CRLF header lines up to $L,
 then the flights back to back: a flight header (big-endian words) and delta-coded data records.
 All files are old protocol (model < 900, one flag byte per record).
 
