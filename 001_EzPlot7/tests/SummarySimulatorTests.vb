@@ -110,7 +110,7 @@ Public Class SummarySimulatorTests
         Assert.Equal("Flt#103", shown(0).Split("-"c)(0))
         Assert.EndsWith("|J. Doe|IMC, icing", shown(1))
         Dim row As DataRow = DbRows("SELECT Crew, Weather FROM FLTFILE WHERE Flt_Num = 103").Rows(0)
-        Assert.Equal({"J. Doe", "IMC, icing"}, {row(0), row(1)})
+        Assert.Equal({"J. Doe", "IMC, icing"}, {CStr(row(0)), CStr(row(1))})
     End Sub
 
     <Fact>

@@ -6,8 +6,8 @@ Imports Mono.Data.Sqlite
 
 ''' <summary>
 ''' The program keeps EzTrends.mdb, Preferences.xml and DataFolder.CFG beside its exe
-''' (Application.StartupPath). Under the test host that is the host's folder, so each test starts
-''' there from the shipped schema, and copies of the data files in tests/data go to a temporary folder.
+''' (Application.StartupPath). The tests run as their own program (xunit v3), so that is the test
+''' output folder; each test starts there from the shipped schema, and copies of the data files in tests/data go to a temporary folder.
 ''' </summary>
 Public Module TestSupport
     Public ReadOnly SourceDir As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "../../../"))
