@@ -30,6 +30,7 @@ Public Module TestSupport
         Directory.CreateDirectory(WorkDir)
         ApplicationDir = StartDir
         PlotDB = False
+        PlotCSV = False
         DataFolderDir = WorkDir & "Data/"
         Directory.CreateDirectory(DataFolderDir)
     End Sub
