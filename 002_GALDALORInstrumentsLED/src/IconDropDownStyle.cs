@@ -52,14 +52,15 @@ namespace GALDALOR.Instruments.LED
 					{
 						si = iw.Index;
 						// Index 0 is "[none]", so image n in the collection is item n+1. If no
-						// name matches, the index runs past the last item.
-						box.SelectedIndex = 1;
+						// name matches, "[none]" is selected.
+						int idx = 1;
 						foreach (ImageObject ifg in ic)
 						{
 							if (ifg.Name == si)
 								break;
-							box.SelectedIndex++;
+							idx++;
 						}
+						box.SelectedIndex = idx < box.Items.Count ? idx : 0;
 					}
 
 					edSvc.DropDownControl(box);
