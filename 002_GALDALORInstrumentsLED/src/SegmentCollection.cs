@@ -178,8 +178,9 @@ namespace GALDALOR.Instruments.LED
 			if (o is Segment)
 			{
 				Segment newobject = (Segment)o;
-                newobject.PutName(GetUniqueName(newobject.GetName()));
+                string uniqueName = GetUniqueName(newobject.GetName());
 				newobject.Initialize(_control, this);
+                newobject.PutName(uniqueName);
 			}
 			return base.Add(o);
 		}
