@@ -27,19 +27,26 @@ namespace GALDALOR.Instruments.LED
                     control.Items.Add(style.GetName());
                 }
                 string styleID = instance.StyleID;
-                // Starts at 0 and counts up to the current style; if it is not found, the index
-                // ends one past the last item.
-                control.SelectedIndex = 0;
+                // Starts at 0 and counts up to the current style; if it is not found, no item
+                // is selected.
+                int selected = 0;
                 foreach (LEDStyle style in styles)
                 {
                     if (style.GetName() == styleID)
                     {
                         break;
                     }
-                    control.SelectedIndex++;
+                    selected++;
+                }
+                if (selected < control.Items.Count)
+                {
+                    control.SelectedIndex = selected;
                 }
                 this.edSvc.DropDownControl(control);
-                value = control.Items[control.SelectedIndex];
+                if (control.SelectedIndex >= 0)
+                {
+                    value = control.Items[control.SelectedIndex];
+                }
             }
             return value;
         }
