@@ -114,8 +114,9 @@ namespace GALDALOR.Instruments.LED
                 LEDStyle style = (LEDStyle) o;
                 // Pasted or added styles are renamed to stay unique and rebound to this control
                 // and collection before storage.
-                style.PutName(this.GetUniqueName(style.GetName()));
+                string uniqueName = this.GetUniqueName(style.GetName());
                 style.Initialize(this._control, this);
+                style.PutName(uniqueName);
             }
             return base.Add(o);
         }
