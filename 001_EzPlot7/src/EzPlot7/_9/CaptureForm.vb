@@ -67,6 +67,7 @@ Public Shared Function BitBlt( _
         ' GetWindowDC must go back through ReleaseDC.
         g.ReleaseHdc(hDestDC)
         ReleaseDC(hWnd, hSrcDC)
+        g.Dispose()
         Return b
     End Function
 
