@@ -87,6 +87,7 @@ Public Class ComPort
             Sleep(40)
         Catch Ex As Exception
             RaiseEvent StatusOut(Ex.ToString)
+            Return False
         End Try
         Return True
     End Function
