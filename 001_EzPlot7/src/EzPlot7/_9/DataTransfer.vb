@@ -245,7 +245,7 @@ Public Class DataTransfer
         SplitAry = Split(SplitLine, ",")
 
         Dim HasUserID As Boolean = False
-        If Trim(SplitAry(0)) = "$U" Then
+        If Trim(SplitAry(0)) = "$U" AndAlso UBound(SplitAry) >= 1 AndAlso SplitAry(1).IndexOf("*") >= 0 Then
             Dim SplitByToken As String
             SplitByToken = SplitAry(1)
             CreatorVal = SplitByToken.Substring(0, SplitByToken.IndexOf("*"))
@@ -396,6 +396,7 @@ Public Class DataTransfer
             Port.Close() 'close port from . net
         Catch ex As Exception
         End Try
+        If Timer1.Enabled Then closeALL()
     End Sub
 
 End Class
