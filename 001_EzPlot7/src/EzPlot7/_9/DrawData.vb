@@ -219,11 +219,11 @@ Partial Public Class DrawData
                 'Change time format on csvsheet and convert "csvsheet" time to time array
                 format_time = ChangeDateFormat(time)
                 time_arr(i) = format_time.ToOADate
-                If i = 0 Then                       'Calculate the following data point time in seconds.
+                If time_0 = DateTime.MinValue Then  'Calculate the following data point time in seconds.
                     time_0 = time
                     time_arr_s(i) = 0
                 Else
-                    ' Seconds are measured from the first record, so time_arr_s(0) is always 0.
+                    ' Seconds are measured from the first readable record, which gets 0.
                     dif_second = time.Subtract(time_0)
                     time_arr_s(i) = GetSeconds(dif_second)
                 End If
@@ -278,8 +278,8 @@ Partial Public Class DrawData
     Public Function getDataIndex(ByRef TimeVal As Double) As Integer
         'Simply go through the "csvsheet" column to look for the unit time
         Dim i As Long
-        ' A zero first time is taken to mean the sheet has not been parsed yet.
-        If time_arr(0) = 0 Then Parsecsvsheet()
+        ' A missing array or a zero first time is taken to mean the sheet has not been parsed yet.
+        If time_arr Is Nothing OrElse time_arr(0) = 0 Then Parsecsvsheet()
 
         For i = 0 To time_arr.Length - 1
             Try
@@ -354,7 +354,7 @@ Partial Public Class DrawData
                 If RawData1.getTIME(x - 2) = x_value Then
                     index = x
                     Exit For
-                ElseIf RawData1.getTIME(x - 2) < x_value And RawData1.getTIME(x - 1) >= x_value Then
+                ElseIf x < total_rec AndAlso RawData1.getTIME(x - 2) < x_value AndAlso RawData1.getTIME(x - 1) >= x_value Then
                     index = x + 1
                     Exit For
                 End If
