@@ -22,7 +22,8 @@ Public Class RightGraph
     Public rit_num_variables As Integer                     'Flag for No/of variables
     Public rit_dataseries1() As DrawData.data_struct        'Array holds all variable
     ''' <summary>
-    ''' x_parm, y1_parm and y2_parm form a stack of 51 saved scales (0 to 50). They share zoom_idx,
+    ''' x_parm, y1_parm and y2_parm form a stack of saved scales, 51 slots (0 to 50) at first and
+    ''' grown when full. They share zoom_idx,
     ''' so they are always pushed and popped together.
     ''' </summary>
     Private x_parm(50) As axis_parm					'structure to save x axis parameter
@@ -184,11 +185,15 @@ Public Class RightGraph
                         Dim tmp_val As Double
                         tmp_val = rit_dataseries1(i).data(cur_time)
                         ' With >=, a later equal value takes over, so a tie goes to the last
-                        ' channel and sample scanned. peak_axisNum is always 0 here.
+                        ' channel and sample scanned. peak_axisNum follows the channel's Y axis.
                         If tmp_val <> DrawData.NULL_VALUE And tmp_val >= peak_val Then
                             peak_val = tmp_val
                             peak_idx = i
-                            peak_axisNum = 0
+                            If AxiPlotX1.Channel(cur_idx).YAxisName = AxiPlotX1.YAxis(1).Name Then
+                                peak_axisNum = 1
+                            Else
+                                peak_axisNum = 0
+                            End If
                             peak_name = rit_dataseries1(i).title
                         End If
                     Catch ex As Exception
@@ -360,9 +365,9 @@ Public Class RightGraph
         'data_arr is the array user click(original or moving average)
         AxiPlotX1.RemoveAllChannels()
         If movePoint = 0 Then
-            AxiPlotX1.TitleText = "Right Engine" & vbCrLf & plot_title
+            AxiPlotX1.TitleText = plot_title
         Else
-            AxiPlotX1.TitleText = "Right Engine" & vbCrLf & plot_title & vbCrLf & "( " & movePoint & " Points Moving Average )"
+            AxiPlotX1.TitleText = plot_title & vbCrLf & "( " & movePoint & " Points Moving Average )"
         End If
 
         Dim i As Integer
@@ -376,7 +381,13 @@ Public Class RightGraph
             ' Every line is reset to width 1, dropping any highlight or preference thickness.
             AxiPlotX1.Channel(i).TraceLineWidth = 1
             ' determine which axis to put the channel
-            If i >= cur_cylnum And i <= (2 * cur_cylnum) - 1 Then ' EGT1, EGT2, CHT1, CHT2
+            If cur_cylnum = 0 Then
+                If i Mod 2 = 0 Then
+                    AxiPlotX1.Channel(cur_idx).YAxisName = AxiPlotX1.YAxis(1).Name
+                Else
+                    AxiPlotX1.Channel(cur_idx).YAxisName = AxiPlotX1.YAxis(0).Name
+                End If
+            ElseIf i >= cur_cylnum And i <= (2 * cur_cylnum) - 1 Then ' EGT1, EGT2, CHT1, CHT2
                 AxiPlotX1.Channel(cur_idx).YAxisName = AxiPlotX1.YAxis(1).Name
             Else
                 AxiPlotX1.Channel(cur_idx).YAxisName = AxiPlotX1.YAxis(0).Name
@@ -462,6 +473,11 @@ Public Class RightGraph
     Private Sub AxiPlotX1_OnBeforeZoomBox(ByVal sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnBeforeZoomBoxEvent) Handles AxiPlotX1.OnBeforeZoomBox
 
         ' store the current scale setting for zoom back
+        If zoom_idx > UBound(x_parm) Then
+            ReDim Preserve x_parm(zoom_idx)
+            ReDim Preserve y1_parm(zoom_idx)
+            ReDim Preserve y2_parm(zoom_idx)
+        End If
         x_parm(zoom_idx).min = AxiPlotX1.XAxis(0).Min
         x_parm(zoom_idx).span = AxiPlotX1.XAxis(0).Span
 
