@@ -17,6 +17,7 @@ Public Class SingleSim
     Private dotArr As ArrayList
     Private step_idx As Integer
     Public rec_idx As Long = 0
+    Private disp_idx As Long = 0
     Public total_rec As Long
     Private egt_step As Integer
     Private cht_step As Integer
@@ -177,6 +178,7 @@ Public Class SingleSim
     ''' <remarks>Call from Timer1_Tick(), btnBackward_Click() and btnForward_Click().
     ''' </remarks>
     Public Sub displayAll(ByVal data_idx As Long)
+        disp_idx = data_idx
         Call DisplayLedRPM(data_idx)
         Call DisplayMessage(data_idx)
         MainForm.setCursorPosition(Graph1.AxiPlotX1, data_idx)
@@ -435,24 +437,23 @@ Public Class SingleSim
         For i = 0 To 6
             Select Case i
                 Case 0
-                    ' The baseline is read from rec_idx. After a timer tick, rec_idx already
-                    ' points one past the displayed record. After a step click, it is the
-                    ' displayed record.
-                    EGT_NRM(0) = OptionGraph1.AxiPlotX1.Channel(0).DataY(rec_idx)
+                    ' The baseline is read from disp_idx, the record last displayed, whether it
+                    ' came from a timer tick or a step click.
+                    EGT_NRM(0) = OptionGraph1.AxiPlotX1.Channel(0).DataY(disp_idx)
                     Call turnOffLed(Led1)
                     ' Every column shows the 10-position baseline bar at once, without waiting for
                     ' the next displayed record.
                     Call turnOnEGTLed(Led1, 10)
                 Case 1
-                    EGT_NRM(1) = OptionGraph1.AxiPlotX1.Channel(1).DataY(rec_idx)
+                    EGT_NRM(1) = OptionGraph1.AxiPlotX1.Channel(1).DataY(disp_idx)
                     Call turnOffLed(Led2)
                     Call turnOnEGTLed(Led2, 10)
                 Case 2
-                    EGT_NRM(2) = OptionGraph1.AxiPlotX1.Channel(2).DataY(rec_idx)
+                    EGT_NRM(2) = OptionGraph1.AxiPlotX1.Channel(2).DataY(disp_idx)
                     Call turnOffLed(Led3)
                     Call turnOnEGTLed(Led3, 10)
                 Case 3
-                    EGT_NRM(3) = OptionGraph1.AxiPlotX1.Channel(3).DataY(rec_idx)
+                    EGT_NRM(3) = OptionGraph1.AxiPlotX1.Channel(3).DataY(disp_idx)
                     Call turnOffLed(Led4)
                     Call turnOnEGTLed(Led4, 10)
                 Case 4
@@ -460,19 +461,19 @@ Public Class SingleSim
                     ' Led5, Led6 and Led7 get a baseline only when their trace is enabled.
                     ' Otherwise their EGT_NRM entry keeps its previous value.
                     If OptionCfg.S_TraceCfg(4).enabled = True Then
-                        EGT_NRM(4) = OptionGraph1.AxiPlotX1.Channel(4).DataY(rec_idx)
+                        EGT_NRM(4) = OptionGraph1.AxiPlotX1.Channel(4).DataY(disp_idx)
                         Call turnOnEGTLed(Led5, 10)
                     End If
                 Case 5
                     Call turnOffLed(Led6)
                     If OptionCfg.S_TraceCfg(5).enabled = True Then
-                        EGT_NRM(5) = OptionGraph1.AxiPlotX1.Channel(5).DataY(rec_idx)
+                        EGT_NRM(5) = OptionGraph1.AxiPlotX1.Channel(5).DataY(disp_idx)
                         Call turnOnEGTLed(Led6, 10)
                     End If
                 Case 6
                     Call turnOffLed(Led7)
                     If OptionCfg.S_TraceCfg(18).enabled = True Then
-                        EGT_NRM(6) = OptionGraph1.AxiPlotX1.Channel(18).DataY(rec_idx)
+                        EGT_NRM(6) = OptionGraph1.AxiPlotX1.Channel(18).DataY(disp_idx)
                         Call turnOnEGTLed(Led7, 10)
                     End If
             End Select
@@ -790,6 +791,7 @@ Public Class SingleSim
         chkRun.Checked = False
         chkRun.Text = "Run"
         rec_idx = 0
+        disp_idx = 0
         step_idx = 0
         Call resetSimulator()
     End Sub
