@@ -135,6 +135,7 @@ Public Class frmArchives
                             IO.File.Copy(cur_data_file_path, existing_data_file_path)
                         Catch ex As Exception
                             MessageBox.Show("Copy file failed.", "EzTrends")
+                            Exit Sub
                         End Try
                     Else
                         Exit Sub
@@ -168,7 +169,7 @@ Public Class frmArchives
 
             txtSource.Text = existing_data_file_path
             Me.Refresh()
-            fileOpenInitDir = cur_data_file_path
+            fileOpenInitDir = System.IO.Path.GetDirectoryName(cur_data_file_path)
             ExpandDatFile(existing_data_file_path)
         End If
     End Sub
@@ -667,23 +668,22 @@ alldone:
         Dim oneFlt As FltData = parseFltInfo(cur_flt_info)
         Dim slash_str As String = "/"
 
-        ' Jet date literals between # marks are built with "/". When the culture uses another
-        ' separator, the date text is split on it and rejoined with "/", e.g. "dd.MM.yyyy
-        ' HH:mm:ss" becomes "dd/MM/yyyy HH:mm:ss". Only the first three pieces are kept.
+        ' Jet date literals between # marks are built with "/" in month-first order, e.g.
+        ' "MM/dd/yyyy HH:mm:ss", whatever the culture's separator and order.
         separator = Threading.Thread.CurrentThread.CurrentCulture.DateTimeFormat.DateSeparator.ToString()
         If separator <> slash_str Then
 
             read_datetime = oneFlt.flt_datetime.ToString()
 
             Dim day_strs() As String = Split(read_datetime, separator)
-            read_datetime = day_strs(0) & slash_str & day_strs(1) & slash_str & day_strs(2)
+            read_datetime = oneFlt.flt_datetime.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
 
 
             ' Only Flt_Info is a parameter; the other values are written into the SQL text. The
             ' duration is quoted text from CStr, which uses the current culture's decimal mark.
             ins_Str = "insert into FLTFILE(Data_File_ID, Flt_Info,Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime)values ( " & cur_file_id.ToString & ", ?, " & oneFlt.flt_num.ToString & ", " & oneFlt.flt_interval.ToString & ", '" & CStr(oneFlt.flt_duration) & "', #" & read_datetime & "#)"
         Else
-            ins_Str = "insert into FLTFILE(Data_File_ID, Flt_Info,Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime)values ( " & cur_file_id.ToString & ", ?, " & oneFlt.flt_num.ToString & ", " & oneFlt.flt_interval.ToString & ", '" & CStr(oneFlt.flt_duration) & "', #" & CStr(oneFlt.flt_datetime) & "#)"
+            ins_Str = "insert into FLTFILE(Data_File_ID, Flt_Info,Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime)values ( " & cur_file_id.ToString & ", ?, " & oneFlt.flt_num.ToString & ", " & oneFlt.flt_interval.ToString & ", '" & CStr(oneFlt.flt_duration) & "', #" & oneFlt.flt_datetime.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#)"
         End If
 
         'extreme case
@@ -1324,7 +1324,7 @@ done:
             Try
                 rec_data = csv_decomp.ReadRecord()
             Catch ex As Exception
-
+                rec_data = Nothing
             End Try
         End While
 
@@ -1440,6 +1440,7 @@ done:
         PrintLine(cFile1)
         intArr = New ArrayList
 
+        Try
         While Not str1 = "$L"
             cfgStr = LineInput(FreeFileIndex)
             str1 = cfgStr.Substring(0, 2)
@@ -1447,8 +1448,10 @@ done:
             parseEachLine(cFile1, cfgStr)
         End While
 
+        Finally
         FileClose(FreeFileIndex)
         FileClose(cFile1)
+        End Try
         getConfiguration = cfgFile
     End Function
     ''' <summary>
