@@ -1037,6 +1037,9 @@ Public Class frmDisplayFlights
             End If
 
         Catch ex As Exception
+            If cnEzTrendsDB.State = ConnectionState.Open Then
+                cnEzTrendsDB.Close()
+            End If
             MessageBox.Show(ex.Message, "EzTrends")
         End Try
 
@@ -1267,7 +1270,7 @@ Public Class frmDisplayFlights
             End If
         Next
 
-        For k = 0 To cols - 1
+        For k = cols - 1 To 0 Step -1
 
             Try
                 in_bracket = CStr(DataRange.Trendssheet.ActiveSheet.Range(Col_Header(k) & start_row).Value)
@@ -1323,8 +1326,9 @@ Public Class frmDisplayFlights
 
         ' Flights are then gathered in ascending flight-number order.
         System.Array.Sort(aircraft_no)
+        aircraft_no = takeoutRedundant(aircraft_no)
 
-        For i = 0 To j - 1
+        For i = 0 To aircraft_no.Length - 1
             For k = 0 To j - 1
                 If aircraft_no(i) = loc_flight(k).flt_num Then
                     dist_flt.Add(loc_flight(k))
@@ -1545,6 +1549,7 @@ Public Class frmDisplayFlights
     Private Sub deleteDuplicatedFlights()
 
         cnEzTrendsDB.Open()
+        Try
         Dim cur_aircraftid As Integer
         Dim dr As dsAIRCRAFT.AIRCRAFTRow
         Dim rows_count As Long
@@ -1607,7 +1612,9 @@ Public Class frmDisplayFlights
             ProgressBar1.Refresh()
         Next
 
-        cnEzTrendsDB.Close()
+        Finally
+            cnEzTrendsDB.Close()
+        End Try
     End Sub
     'group the same flts into an array
     Private Sub searchSameFlt(ByVal flt_file_arr As ArrayList)
@@ -1615,6 +1622,7 @@ Public Class frmDisplayFlights
         Dim num As Integer
         Dim tmp_flt As flt_data
         Dim cur_flt As flt_data
+        Dim grouped As New ArrayList
         num = flt_file_arr.Count
         For i = 0 To num - 1
             cur_flt = flt_file_arr(i)
@@ -1623,8 +1631,9 @@ Public Class frmDisplayFlights
                 tmp_flt = flt_file_arr(j)
                 ' Duplicate means same flight number, recording interval and start time; file name
                 ' and path may differ.
-                If (cur_flt.flt_num = tmp_flt.flt_num And cur_flt.flt_interval = tmp_flt.flt_interval And cur_flt.flt_datetime = tmp_flt.flt_datetime) Then
+                If (cur_flt.flt_num = tmp_flt.flt_num And cur_flt.flt_interval = tmp_flt.flt_interval And cur_flt.flt_datetime = tmp_flt.flt_datetime) And Not grouped.Contains(i) Then
                     dup_flt.Add(tmp_flt)
+                    grouped.Add(j)
                 End If
             Next
             If dup_flt.Count <> 0 Then
@@ -1872,8 +1881,8 @@ Public Class frmDisplayFlights
             End If
             ' Get the data file id from table 'DATAFILE' for a specific file name and specific aircraft
             Dim dsdf As New dsDATAFILE
-            ' This lookup matches on file name and aircraft only, and takes the first row found.
-            daDATAFILE.SelectCommand.CommandText = "select * from DATAFILE where File_Name = '" & sqlStr(local_filename) & "' and Aircraft_ID =" & aircraftId
+            ' This lookup matches on file name, aircraft and path, and takes the first row found.
+            daDATAFILE.SelectCommand.CommandText = "select * from DATAFILE where File_Name = '" & sqlStr(local_filename) & "' and Aircraft_ID =" & aircraftId & " and File_Path = '" & sqlStr(local_filepath) & "'"
             daDATAFILE.Fill(dsdf)
             Dim draft As dsDATAFILE.DATAFILERow
             If dsdf.DATAFILE.Rows.Count >= 1 Then
@@ -1956,12 +1965,11 @@ Public Class frmDisplayFlights
         'store the character of date separator
         dateformat = System.Threading.Thread.CurrentThread.CurrentCulture.DateTimeFormat.DateSeparator.ToString()
 
-        ' The # date literal is written with "/" separators. With another separator the date text
-        ' is rebuilt around "/". For example, "25.11.2002 14:30:00" with "." gives "25/11/2002
-        ' 14:30:00", with the fields kept in the order the culture wrote them.
+        ' The # date literal is written with "/" separators, month first, in the invariant
+        ' culture. For example, 25 November 2002 at 14:30 gives "11/25/2002 14:30:00".
         If dateformat <> "/" Then
-            temp = flt_info.flt_datetime.ToString()
-            temp_arr = Split(temp, dateformat)
+            temp = flt_info.flt_datetime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
+            temp_arr = Split(temp, "/")
             '11/25/2002 copare with cur date format
             temp = temp_arr(0) & "/" & temp_arr(1) & "/" & temp_arr(2)
             cmd = "insert into FLTFILE(Data_File_ID, Flt_Info,Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime)" & _
@@ -1970,7 +1978,7 @@ Public Class frmDisplayFlights
         Else
             cmd = "insert into FLTFILE(Data_File_ID, Flt_Info,Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime)" & _
             "values ( " & cur_file_id & ", '" & sqlStr(cur_flt_info) & "', " & flt_info.flt_num & ", " & flt_info.flt_interval & _
-            ", '" & flt_info.flt_duration & "', " & "#" & flt_info.flt_datetime & "#" & ")"
+            ", '" & flt_info.flt_duration & "', " & "#" & flt_info.flt_datetime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) & "#" & ")"
         End If
 
         ' Culture strings ending in "a.m." or "p.m." are shortened to "am" or "pm", e.g.
