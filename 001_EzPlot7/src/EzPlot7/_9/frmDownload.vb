@@ -166,6 +166,7 @@ Partial Public Class frmDownload
             MessageBox.Show("Download failed.", "EzTrends", MessageBoxButtons.OK, MessageBoxIcon.Information)
             frmEzSave1.Show()
         End If
+        dtLoad.Dispose()
     End Sub
 
 End Class
