@@ -4,6 +4,9 @@ Option Explicit On
 Namespace EzPlot7._9
 Public Class frmFltInfo
 
+    ' The Flt_File_ID of each row of the grid's table, in the table's row order.
+    Private GridFltFileID As New List(Of Object)
+
     Public Sub New()
         MyBase.New()
 
@@ -16,7 +19,7 @@ Public Class frmFltInfo
 
         Dim i As Integer
         Dim dsFLTINFO As dsFLTFILE = New dsFLTFILE()
-        Dim sql As String = "select Flt_Info, Crew, Weather from FLTFILE where "
+        Dim sql As String = "select Flt_Info, Crew, Weather, Flt_File_ID from FLTFILE where "
         ' Each ID becomes an OR term; only the last one gets no trailing " or ", so 3 IDs give
         ' "Flt_File_ID = a or Flt_File_ID = b or Flt_File_ID = c".
         For i = 0 To UBound(Flt_File_ID_Arr, 1)
@@ -49,6 +52,7 @@ Public Class frmFltInfo
             col.ColumnName = ColNames(loopCounter)
             TempTable.Columns.Add(col)
         Next
+        Dim RowFltFileID As New List(Of Object)
 
         Dim FltInfoRow As dsFLTFILE.FLTFILERow
 
@@ -76,6 +80,7 @@ Public Class frmFltInfo
                 End Try
 
                 TempTable.Rows.Add(Row)
+                RowFltFileID.Add(FltInfoRow("Flt_File_ID"))
             Next
         Catch ex As Exception
             MessageBox.Show(ex.Message, "EzTrends", MessageBoxButtons.OK, MessageBoxIcon.Error)
@@ -83,6 +88,7 @@ Public Class frmFltInfo
         End Try
 
         dgFltInfo.DataSource = TempTable
+        GridFltFileID = RowFltFileID
         'adjust the column styles
 
         formatColumnWidth(ColNames)
@@ -135,8 +141,7 @@ Public Class frmFltInfo
         ReDim crewstring(numflight - 1)
         ReDim Weatherstring(numflight - 1)
 
-        ' Row k is written back to Flt_File_ID_Arr(k), so grid rows must stay in the same order as
-        ' the ID array.
+        ' Row k is written back to the Flt_File_ID read with it (GridFltFileID).
         For k = 0 To numflight - 1
 
             crewstring(k) = DBTest.Rows(k).Item(1)
@@ -152,7 +157,7 @@ Public Class frmFltInfo
                 daFLTFILE.UpdateCommand.Parameters.Clear()
                 daFLTFILE.UpdateCommand.Parameters.AddWithValue("Crew", crewstring(k))
                 daFLTFILE.UpdateCommand.Parameters.AddWithValue("Weather", Weatherstring(k))
-                daFLTFILE.UpdateCommand.Parameters.AddWithValue("Flt_File_ID", Flt_File_ID_Arr(k))
+                daFLTFILE.UpdateCommand.Parameters.AddWithValue("Flt_File_ID", GridFltFileID(k))
                 rows_affected = daFLTFILE.UpdateCommand.ExecuteNonQuery
                 ' Set when any row is written, so the summary form is refreshed. It is reset to
                 ' False on load.
