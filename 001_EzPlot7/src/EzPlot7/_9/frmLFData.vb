@@ -73,7 +73,7 @@ Public Class frmLFData
     Private RFF_Direction As SLOPE
     ''' <summary>
     ''' Chooses which engine's arrays, text boxes and sheet the shared methods use. It is set by the
-    ''' two Analyze buttons and stays set afterwards.
+    ''' two Analyze buttons and by PopulateHeader, and stays set afterwards.
     ''' </summary>
     Private Rit_Engine As Boolean = False
     Private HasTitle As Boolean = False
@@ -541,9 +541,10 @@ Public Class frmLFData
             Return SLOPE.DOWN
         End If
         ' When the two samples are equal, a cylinder keeps the direction already stored in
-        ' EGT_Direction for that cylinder. This is so a flat top does not count as falling. The
-        ' fuel flow channel reports LEVEL instead.
+        ' EGT_Direction or REGT_Direction for that cylinder. This is so a flat top does not count
+        ' as falling. The fuel flow channel reports LEVEL instead.
         If Cyl > 0 Then
+            If Rit_Engine Then Return REGT_Direction(Cyl)
             Return EGT_Direction(Cyl)
         Else
             Return SLOPE.LEVEL
@@ -624,15 +625,15 @@ Public Class frmLFData
         i = 1
         For j = 1 To 9
             If Not Rit_Engine Then
-                ' Only peaks with a nonzero record index are copied, so a peak at record 0 counts
-                ' as not found. The sort and the order string read slots 1 to cyls, so they depend
+                ' Only peaks with a positive EGT value are copied, so an unset slot counts as not
+                ' found. The sort and the order string read slots 1 to cyls, so they depend
                 ' on each of those slots having been filled.
-                If EGT_Peak(j).Row > 0 Then
+                If EGT_Peak(j).EGTVal > 0 Then
                     SortedPeaks(i) = EGT_Peak(j)
                     i += 1
                 End If
             Else
-                If REGT_Peak(j).Row > 0 Then
+                If REGT_Peak(j).EGTVal > 0 Then
                     SortedPeaks(i) = REGT_Peak(j)
                     i += 1
                 End If
@@ -1066,8 +1067,9 @@ Public Class frmLFData
         Try
             LF_sheet.ActiveSheet.Protection.Enabled = False
 
-            ' The left or right branch follows Rit_Engine, the engine last analyzed, not the sheet
-            ' that was passed in.
+            ' The left or right branch follows the sheet that was passed in, and Rit_Engine is set
+            ' to match so the saved preferences follow it too.
+            Rit_Engine = LF_sheet Is LF_DataR
             If Not Rit_Engine Then
 
                 ' The eight header rows are inserted only once per rebuilt sheet. Repeated print
