@@ -100,9 +100,11 @@ Public Class frmMem
         Dim LastError As Integer
         ' A zero handle means registration failed, and the raw error code is shown.
         If (RegistrationHandleTest.ToInt32 = IntPtr.Zero.ToInt32) Then
-            LastError = Win32.GetLastError
+            LastError = Marshal.GetLastWin32Error()
             MessageBox.Show(LastError.ToString)
         End If
+
+        Marshal.FreeHGlobal(DevBroadcastDeviceInterfaceBuffer)
 
     End Sub
 
