@@ -243,7 +243,7 @@ Public Class frmNOption
             iEnd = 55
         Else
             iStart = 0
-            iEnd = 85
+            iEnd = 88
         End If
 
 
@@ -627,22 +627,22 @@ Public Class frmNOption
 
         If Not RawData1.isTwin Then
             ' Traces not averaged below keep no data in moveArr.
-            ReDim moveArr(42)
+            ReDim moveArr(55)
         Else
-            ReDim moveArr(85)
+            ReDim moveArr(88)
         End If
 
         ' A count of 0 skips averaging, and the replot uses the raw data.
         If Not movePoint = 0 Then
             If Not RawData1.isTwin Then
-                For i = 0 To 42
+                For i = 0 To 55
                     If OptionCfg.S_TraceCfg(i).enabled Then
                         moveArr(i).data = CalMoveAvg(RawData1(i).data, movePoint, 0)
                     End If
 
                 Next i
             Else
-                For i = 0 To 85
+                For i = 0 To 88
                     If OptionCfg.T_TraceCfg(i).enabled Then
                         moveArr(i).data = CalMoveAvg(RawData1(i).data, movePoint, 0)
                     End If
@@ -690,7 +690,7 @@ Public Class frmNOption
     End Sub
 
     ''' <summary>
-    ''' The zoom history has 51 slots (0 to 50). Axis 4 is not saved, because OnYAxisMinChange pins
+    ''' The zoom history starts with 51 slots (0 to 50) and grows as needed. Axis 4 is not saved, because OnYAxisMinChange pins
     ''' it.
     ''' </summary>
     Private x_parm(50) As axis_parm
@@ -731,6 +731,13 @@ Public Class frmNOption
     ''' reverse order.
     ''' </summary>
     Private Sub AxiPlotX1_OnBeforeZoomBox(ByVal sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnBeforeZoomBoxEvent) Handles AxiPlotX1.OnBeforeZoomBox
+        If zoom_idx > UBound(x_parm) Then
+            ReDim Preserve x_parm(zoom_idx)
+            ReDim Preserve y1_parm(zoom_idx)
+            ReDim Preserve y2_parm(zoom_idx)
+            ReDim Preserve y3_parm(zoom_idx)
+            ReDim Preserve y4_parm(zoom_idx)
+        End If
         x_parm(zoom_idx).min = AxiPlotX1.get_XAxis(0).Min
         x_parm(zoom_idx).span = AxiPlotX1.get_XAxis(0).Span
         y1_parm(zoom_idx).min = AxiPlotX1.get_YAxis(0).Min
