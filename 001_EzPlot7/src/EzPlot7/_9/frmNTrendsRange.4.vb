@@ -372,10 +372,12 @@ Partial Public Class frmNTrendsRange
         highlightChannel(sender, e.index)
 
     End Sub
+    ' The plot that pre_idx belongs to.
+    Private pre_obj As Object
     Private Sub highlightChannel(ByVal cur_object As Object, ByVal cur_index As Integer)
         ' Clicking the highlighted channel again toggles it: width 4 with markers on, or width 2
         ' with markers off.
-        If cur_index = pre_idx Then
+        If cur_index = pre_idx AndAlso cur_object Is pre_obj Then
             If cur_object.Channel(cur_index).TraceLineWidth = 4 Then
                 cur_object.Channel(cur_index).TraceLineWidth = 2
                 cur_object.channel(cur_index).MarkersVisible = False
@@ -388,8 +390,8 @@ Partial Public Class frmNTrendsRange
             ' A pre_idx of 1000 is treated as having no earlier selection to reset.
             If pre_idx <> 1000 Then
                 Try 'This covers if a previous selected channel when a new file is opened.
-                    cur_object.Channel(pre_idx).TraceLineWidth = 2
-                    cur_object.channel(pre_idx).MarkersVisible = False
+                    pre_obj.Channel(pre_idx).TraceLineWidth = 2
+                    pre_obj.channel(pre_idx).MarkersVisible = False
                 Catch ex As Exception
                 End Try
             End If
@@ -402,6 +404,7 @@ Partial Public Class frmNTrendsRange
         ' This is stored even when the highlight was just turned off, so the next click on the
         ' same channel turns it back on.
         pre_idx = cur_index
+        pre_obj = cur_object
 
     End Sub
     Private Sub activeDataPoint(ByVal cur_obj As Object, ByVal cur_idx As Integer)
