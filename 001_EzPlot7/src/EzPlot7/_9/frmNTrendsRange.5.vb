@@ -64,7 +64,7 @@ Partial Public Class frmNTrendsRange
                 If (fUnit = 0) Then
                     Return Format(cur_val, "#0.0")
                 Else
-                   
+                    Return Format(cur_val, "#0")
                 End If
 
 
