@@ -491,13 +491,13 @@ Partial Public Class frmOptionConfig
 
   End Sub
 
-  Private Sub enableY3defaultBtn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMax3.TextChanged
+  Private Sub enableY3defaultBtn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMin3.TextChanged, txtMax3.TextChanged
 
     btnReset3.Enabled = True
 
   End Sub
 
-  Private Sub enableY4defaultBtn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMax4.TextChanged
+  Private Sub enableY4defaultBtn(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMin4.TextChanged, txtMax4.TextChanged
 
     btnReset4.Enabled = True
 
