@@ -127,7 +127,7 @@ Partial Public Class frmOptionConfig
         LoadValue(nRAUXAxis, EZP.Prefs.nRAUXAxis)
         LoadValue(nFF2Axis, EZP.Prefs.nFF2Axis)
 
-        LoadValue(nUSDAxis, EZP.Prefs.nUSD2Axis)
+        LoadValue(nUSD2Axis, EZP.Prefs.nUSD2Axis)
         LoadValue(nHYD1Axis, EZP.Prefs.nHYD1Axis)
         LoadValue(nHYD2Axis, EZP.Prefs.nHYD2Axis)
 
@@ -243,7 +243,7 @@ Partial Public Class frmOptionConfig
         cbTAMP2.Checked = EZP.Prefs.cbTAMP2
 
         LoadValue(nLT1Axis, EZP.Prefs.nLT1Axis)
-        LoadValue(nLT1Axis, EZP.Prefs.nLT2Axis)
+        LoadValue(nLT2Axis, EZP.Prefs.nLT2Axis)
         LoadValue(nLCLDAxis, EZP.Prefs.nLCLDAxis)
         LoadValue(nLOILTAxis, EZP.Prefs.nLOILTAxis)
         LoadValue(nLCDTAxis, EZP.Prefs.nLCDTAxis)
@@ -253,7 +253,7 @@ Partial Public Class frmOptionConfig
         LoadValue(nLDIFAxis, EZP.Prefs.nLDIFAxis)
         LoadValue(nLUSDAxis, EZP.Prefs.nLUSDAxis)
         LoadValue(nRT1Axis, EZP.Prefs.nRT1Axis)
-        LoadValue(nRT1Axis, EZP.Prefs.nRT2Axis)
+        LoadValue(nRT2Axis, EZP.Prefs.nRT2Axis)
         LoadValue(nRCLDAxis, EZP.Prefs.nRCLDAxis)
         LoadValue(nROILTAxis, EZP.Prefs.nROILTAxis)
         LoadValue(nRCDTAxis, EZP.Prefs.nRCDTAxis)
@@ -303,8 +303,8 @@ Partial Public Class frmOptionConfig
         LoadValue(lEGTAxis, EZP.Prefs.lEGTAxis)
         LoadValue(lCHTAxis, EZP.Prefs.lCHTAxis)
 
-        LoadValue(lEGTAxis, EZP.Prefs.rEGTAxis)
-        LoadValue(lCHTAxis, EZP.Prefs.rCHTAxis)
+        LoadValue(rEGTAxis, EZP.Prefs.rEGTAxis)
+        LoadValue(rCHTAxis, EZP.Prefs.rCHTAxis)
 
         LoadValue(tLineWidth, EZP.Prefs.TLineThickness)
 
