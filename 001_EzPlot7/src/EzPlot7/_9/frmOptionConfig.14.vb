@@ -195,7 +195,7 @@ Partial Public Class frmOptionConfig : Inherits System.Windows.Forms.Form
         ' These axis numbers are stored separately from the ones above. A reading shown in both
         ' groups keeps its own axis choice in each.
         EZP.Prefs.nLT1Axis = Convert.ToInt32(nLT1Axis.Value)
-        EZP.Prefs.nLT2Axis = Convert.ToInt32(nLT1Axis.Value)
+        EZP.Prefs.nLT2Axis = Convert.ToInt32(nLT2Axis.Value)
         EZP.Prefs.nLCLDAxis = Convert.ToInt32(nLCLDAxis.Value)
         EZP.Prefs.nLOILTAxis = Convert.ToInt32(nLOILTAxis.Value)
         EZP.Prefs.nLCDTAxis = Convert.ToInt32(nLCDTAxis.Value)
@@ -205,7 +205,7 @@ Partial Public Class frmOptionConfig : Inherits System.Windows.Forms.Form
         EZP.Prefs.nLDIFAxis = Convert.ToInt32(nLDIFAxis.Value)
         EZP.Prefs.nLUSDAxis = Convert.ToInt32(nLUSDAxis.Value)
         EZP.Prefs.nRT1Axis = Convert.ToInt32(nRT1Axis.Value)
-        EZP.Prefs.nRT2Axis = Convert.ToInt32(nRT1Axis.Value)
+        EZP.Prefs.nRT2Axis = Convert.ToInt32(nRT2Axis.Value)
         EZP.Prefs.nRCLDAxis = Convert.ToInt32(nRCLDAxis.Value)
         EZP.Prefs.nROILTAxis = Convert.ToInt32(nROILTAxis.Value)
         EZP.Prefs.nRCDTAxis = Convert.ToInt32(nRCDTAxis.Value)
