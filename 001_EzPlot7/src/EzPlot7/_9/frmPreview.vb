@@ -78,6 +78,8 @@ Public Class frmPreview
         e.Graphics.DrawImage(bm, rect, bm.GetBounds(GraphicsUnit.Pixel), GraphicsUnit.Pixel)
         Dim font As New Font("Arial", 10, FontStyle.Regular)
         e.Graphics.DrawString(Now.ToString() + "Copyright (c) 1999 - 2010 by Contoso Avionics, All Rights Reserved.", font, Brushes.Black, rect.Left, rect.Top + rect.Height + font.GetHeight(e.Graphics))
+        font.Dispose()
+        bm.Dispose()
     End Sub
 #End Region
 
