@@ -110,7 +110,7 @@ Public Class frmProperties
 
         Catch ex As Exception
             MessageBox.Show(ex.Message, "EzTrends", MessageBoxButtons.OK, MessageBoxIcon.Error)
-            End
+            Exit Sub
         Finally
             cnEzTrendsDB.Close()
 
