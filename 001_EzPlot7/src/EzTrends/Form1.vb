@@ -191,7 +191,7 @@ Public Class Form1
             If ((fltstr1.IndexOf("Deg") <> -1) And (fltstr1.IndexOf("F/F") <> -1)) Then
                 index1 = InStr(fltstr1, "Deg")
                 index2 = InStr(fltstr1, "F/F")
-                OATUnit(0) = Trim(Mid(fltstr1, index1 + 3, index2 - index1 - 1))
+                OATUnit(0) = Trim(Mid(fltstr1, index1 + 3, index2 - index1 - 3))
                 FFUnit(0) = Trim(Mid(fltstr1, index2 + 3))
             ElseIf ((fltstr1.IndexOf("Deg") <> -1) And (fltstr1.IndexOf("F/F") = -1)) Then
                 FFUnit(0) = ""
@@ -285,6 +285,7 @@ Public Class Form1
             Next
             Refresh()
             LstDetails.Items.Add("")
+            line_idx = line_idx + 1
             LstDetails.ClearSelected()
 
             FltDetail(i, 3) = details(0)
@@ -293,6 +294,8 @@ Public Class Form1
 
 
             IsFirst = True
+            FristRec = ""
+            recordEnd = ""
             'get the colomn name at the frist line
             strLine = NewDecomp.ReadRecord
             colNames = Split(strLine, ",")
