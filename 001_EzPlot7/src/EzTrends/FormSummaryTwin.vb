@@ -252,8 +252,9 @@ Public Class FormSummaryTwin
     End Sub
 
     Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
-        Dim fm As New frmFltInfo
-        fm.ShowDialog()
+        Using fm As New frmFltInfo
+            fm.ShowDialog()
+        End Using
     End Sub
 
     Private Sub SummarySheet_CellPainting(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles SummarySheet.CellPainting, SummarySheetR.CellPainting
