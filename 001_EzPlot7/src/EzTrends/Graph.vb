@@ -346,7 +346,13 @@ ending:
             AxiPlotX1.Channel(n).XAxisName = AxiPlotX1.XAxis(0).Name
             AxiPlotX1.Channel(i).TraceLineWidth = 1
 
-            If i >= cur_cylnum And i <= 2 * cur_cylnum - 1 Then
+            If cur_cylnum = 0 Then
+                If i Mod 2 = 0 Then
+                    AxiPlotX1.Channel(n).YAxisName = AxiPlotX1.YAxis(1).Name
+                Else
+                    AxiPlotX1.Channel(n).YAxisName = AxiPlotX1.YAxis(0).Name
+                End If
+            ElseIf i >= cur_cylnum And i <= 2 * cur_cylnum - 1 Then
                 AxiPlotX1.Channel(n).YAxisName = AxiPlotX1.YAxis(1).Name
             Else
                 AxiPlotX1.Channel(n).YAxisName = AxiPlotX1.YAxis(0).Name
@@ -397,6 +403,7 @@ ending:
 
     Private Sub AxiPlotX1_OnBeforeZoomBox(ByVal sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnBeforeZoomBoxEvent) Handles AxiPlotX1.OnBeforeZoomBox
         ' Runs before the zoom box applies, so the limits saved here are the pre-zoom view.
+        If zoom_idx > UBound(x_parm) Then Exit Sub
         x_parm(zoom_idx).min = AxiPlotX1.XAxis(0).Min
         x_parm(zoom_idx).span = AxiPlotX1.XAxis(0).Span
         y1_parm(zoom_idx).min = AxiPlotX1.YAxis(0).Min
