@@ -134,6 +134,7 @@ Module Module2
                 Next idx
 
             Catch ex2 As Exception
+                FileClose(fidx)
                 System.IO.File.Delete(f_limit)
                 yminspan = getYMinSpan(f_limit)
                 Exit Try
