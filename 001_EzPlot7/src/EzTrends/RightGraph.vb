@@ -15,7 +15,7 @@ Public Class RightGraph
     Dim num_variables As Integer
 
     ''' <summary>
-    ''' Zoom history: entries 0 to 50, one for each zoom box, indexed by zoom_idx.
+    ''' Zoom history: entries 0 to 50, one for each of the most recent zoom boxes, indexed by zoom_idx.
     ''' </summary>
     Dim x_parm(50) As axis_parm
     Dim y1_parm(50) As axis_parm
@@ -322,7 +322,13 @@ Public Class RightGraph
             AxiPlotX1.get_Channel(idx).XAxisName = AxiPlotX1.get_XAxis(0).Name
             AxiPlotX1.get_Channel(i).TraceLineWidth = 1
 
-            If (i >= cur_cylnum And i <= (2 * cur_cylnum - 1)) Then
+            If cur_cylnum = 0 Then
+                If i Mod 2 = 0 Then
+                    AxiPlotX1.get_Channel(idx).YAxisName = AxiPlotX1.get_YAxis(1).Name
+                Else
+                    AxiPlotX1.get_Channel(idx).YAxisName = AxiPlotX1.get_YAxis(0).Name
+                End If
+            ElseIf (i >= cur_cylnum And i <= (2 * cur_cylnum - 1)) Then
                 AxiPlotX1.get_Channel(idx).YAxisName = AxiPlotX1.get_YAxis(1).Name
             Else
                 AxiPlotX1.get_Channel(idx).YAxisName = AxiPlotX1.get_YAxis(0).Name
@@ -403,6 +409,12 @@ Public Class RightGraph
     ''' restore them.
     ''' </summary>
     Private Sub AxiPlotX1_OnBeforeZoomBox(ByVal sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnBeforeZoomBoxEvent) Handles AxiPlotX1.OnBeforeZoomBox
+        If zoom_idx > UBound(x_parm) Then
+            Array.Copy(x_parm, 1, x_parm, 0, UBound(x_parm))
+            Array.Copy(y1_parm, 1, y1_parm, 0, UBound(y1_parm))
+            Array.Copy(y2_parm, 1, y2_parm, 0, UBound(y2_parm))
+            zoom_idx = UBound(x_parm)
+        End If
         x_parm(zoom_idx).min = AxiPlotX1.get_XAxis(0).Min
         x_parm(zoom_idx).span = AxiPlotX1.get_XAxis(0).Span
         y1_parm(zoom_idx).min = AxiPlotX1.get_YAxis(0).Min
