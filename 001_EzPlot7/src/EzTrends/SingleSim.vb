@@ -248,6 +248,9 @@ Public Class SingleSim
                 ' 1400 gives (1400 - 800) / 47 + 1 = 13.8, rounded to 14 LEDs. Convert.ToInt32
                 ' rounds halves to the even integer, and results below 1 light nothing.
                 x_egt = Convert.ToInt32((egt_val - EGT_MIN) / egt_step + 1)
+                If x_egt > BAR_NUM Then
+                    x_egt = BAR_NUM
+                End If
             Else
                 x_egt = 0
             End If
