@@ -30,6 +30,8 @@ Public Class TwinSim
 
     Dim step_idx As Integer
     Public rec_idx As Long = 0
+    ' The record last shown by displayAll, which NRM takes its baselines from.
+    Private disp_idx As Long = 0
     Public total_rec As Long
     Dim egt_step As Integer
     Dim cht_step As Integer
@@ -179,7 +181,7 @@ Public Class TwinSim
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Wraps after displaying, so playback restarts at record 0 once the last record has been
-        ' shown and rec_idx, which NRM and the cursors read, never points past the last record.
+        ' shown and rec_idx, which the cursors read, never points past the last record.
         Call displayAll(rec_idx)
         rec_idx += 1
         If rec_idx > (total_rec - 1) Then
@@ -192,6 +194,7 @@ Public Class TwinSim
     ''' the same record.
     ''' </summary>
     Public Sub displayAll(ByVal data_idx As Long)
+        disp_idx = data_idx
         Call DisplayLed(data_idx)
         Call DisplayMessage(data_idx)
         ChangeGraphCursorPosition(data_idx)
@@ -468,6 +471,10 @@ Public Class TwinSim
                 ' EGT_MAX 1650 gives 19.1, which rounds to 19. Values below EGT_MIN give zero or
                 ' negative counts.
                 egt_bar_num = Convert.ToInt32(((egt_val - EGT_MIN) / egt_step) + 1)
+                ' Qualified, because the local bar_num hides the constant in this Sub.
+                If egt_bar_num > TwinSim.BAR_NUM Then
+                    egt_bar_num = TwinSim.BAR_NUM
+                End If
             Else
                 egt_bar_num = 0
             End If
@@ -664,32 +671,30 @@ Public Class TwinSim
         For i = 0 To j - 1
             Select Case i
                 Case 0
-                    ' Reads rec_idx directly. While running, this is the record the next tick will
-                    ' show, one past the record on screen. After a step button, it is the record
-                    ' on screen.
-                    LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(0).DataY(rec_idx)
-                    REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(42).DataY(rec_idx)
+                    ' Reads disp_idx, the record on screen, whether a tick or a step button showed it.
+                    LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(0).DataY(disp_idx)
+                    REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(42).DataY(disp_idx)
                     Call turnOffLed(LLed1)
                     Call turnOffLed(RLed1)
                     Call turnOnEGTLed(LLed1, 10)
                     Call turnOnEGTLed(RLed1, 10)
                 Case 1
-                    LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(1).DataY(rec_idx)
-                    REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(43).DataY(rec_idx)
+                    LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(1).DataY(disp_idx)
+                    REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(43).DataY(disp_idx)
                     Call turnOffLed(LLed2)
                     Call turnOffLed(RLed2)
                     Call turnOnEGTLed(LLed2, 10)
                     Call turnOnEGTLed(RLed2, 10)
                 Case 2
-                    LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(2).DataY(rec_idx)
-                    REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(44).DataY(rec_idx)
+                    LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(2).DataY(disp_idx)
+                    REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(44).DataY(disp_idx)
                     Call turnOffLed(LLed3)
                     Call turnOffLed(RLed3)
                     Call turnOnEGTLed(LLed3, 10)
                     Call turnOnEGTLed(RLed3, 10)
                 Case 3
-                    LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(3).DataY(rec_idx)
-                    REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(45).DataY(rec_idx)
+                    LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(3).DataY(disp_idx)
+                    REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(45).DataY(disp_idx)
                     Call turnOffLed(LLed4)
                     Call turnOffLed(RLed4)
                     Call turnOnEGTLed(LLed4, 10)
@@ -698,34 +703,34 @@ Public Class TwinSim
                     ' Columns 5 to 7 take a baseline only when their trace is enabled. Otherwise
                     ' they keep the value from an earlier capture.
                     If OptionCfg.T_TraceCfg(4).enabled Then
-                        LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(4).DataY(rec_idx)
+                        LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(4).DataY(disp_idx)
                         Call turnOffLed(LLed5)
                         Call turnOnEGTLed(LLed5, 10)
                     End If
                     If OptionCfg.T_TraceCfg(46).enabled Then
-                        REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(46).DataY(rec_idx)
+                        REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(46).DataY(disp_idx)
                         Call turnOffLed(RLed5)
                         Call turnOnEGTLed(RLed5, 10)
                     End If
                 Case 5
                     If OptionCfg.T_TraceCfg(5).enabled Then
-                        LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(5).DataY(rec_idx)
+                        LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(5).DataY(disp_idx)
                         Call turnOffLed(LLed6)
                         Call turnOnEGTLed(LLed6, 10)
                     End If
                     If OptionCfg.T_TraceCfg(47).enabled Then
-                        REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(47).DataY(rec_idx)
+                        REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(47).DataY(disp_idx)
                         Call turnOffLed(RLed6)
                         Call turnOnEGTLed(RLed6, 10)
                     End If
                 Case 6
                     If OptionCfg.T_TraceCfg(18).enabled Then
-                        LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(18).DataY(rec_idx)
+                        LEGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(18).DataY(disp_idx)
                         Call turnOffLed(LLed7)
                         Call turnOnEGTLed(LLed7, 10)
                     End If
                     If OptionCfg.T_TraceCfg(60).enabled Then
-                        REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(60).DataY(rec_idx)
+                        REGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(60).DataY(disp_idx)
                         Call turnOffLed(RLed7)
                         Call turnOnEGTLed(RLed7, 10)
                     End If
@@ -790,6 +795,7 @@ Public Class TwinSim
         btnRun.Text = "Run"
         ' Both indexes must be reset before resetSimulator, because VisibleDots reads step_idx.
         rec_idx = 0
+        disp_idx = 0
         step_idx = 0
         resetSimulator()
     End Sub
