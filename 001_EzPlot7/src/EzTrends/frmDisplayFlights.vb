@@ -1681,8 +1681,11 @@ Public Class frmDisplayFlights
         Dim flt_file_1, flt_file_2 As flt_data
 
         total_num = flt_file_arr.Count
+        Dim handled(total_num - 1) As Boolean
 
         For i = 0 To total_num - 1
+            ' A record already placed in an earlier group is not grouped again.
+            If handled(i) Then Continue For
             ' Two records are duplicates when flight number, recording interval and start time all
             ' match within one aircraft. Each group holds the later matches followed by the record
             ' at i.
@@ -1694,6 +1697,7 @@ Public Class frmDisplayFlights
                    flt_file_1.flt_interval = flt_file_2.flt_interval And _
                    flt_file_1.flt_datetime = flt_file_2.flt_datetime Then
                     dupFlt_arr.Add(flt_file_2)
+                    handled(j) = True
                 End If
             Next
             If dupFlt_arr.Count <> 0 Then
