@@ -329,9 +329,10 @@ Namespace EzTrends
                 ' An exception from showing the summary is reported, and the other views below are
                 ' still hidden.
                 Summary1.Show()
-                Me.Cursor = Cursors.Default
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                Me.Cursor = Cursors.Default
             End Try
             RawData1.Hide()
             Graph1.Hide()
@@ -633,10 +634,10 @@ Namespace EzTrends
             ' ActiveMdiChild to be set.
             If ActiveMdiChild Is Nothing Then Exit Sub
             FormatPrintingForm()
-            Dim timerStart As Double = Microsoft.VisualBasic.DateAndTime.Timer
+            Dim timerStart As System.Diagnostics.Stopwatch = System.Diagnostics.Stopwatch.StartNew()
             ' Pumps messages for about one second so the child, just resized and made borderless,
-            ' repaints before CreateBitmap captures it. Timer counts seconds since midnight.
-            While Microsoft.VisualBasic.DateAndTime.Timer <= timerStart + 1
+            ' repaints before CreateBitmap captures it. The stopwatch measures elapsed time.
+            While timerStart.ElapsedMilliseconds <= 1000
                 Application.DoEvents()
             End While
             objFrmP.picPreview.Image = CaptureForm.CreateBitmap(MainForm.ActiveMdiChild)
@@ -1001,10 +1002,9 @@ Namespace EzTrends
 
 #Region " Help Update "
         Private Sub menuHelpUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles menuHelpUpdate.Click
-            ' ".\EzUpdate.exe" is resolved against the current directory of the process. The
-            ' export dialog sets RestoreDirectory, so browsing there does not move it. The quotes
+            ' The updater is taken from the application folder. The quotes
             ' keep an executable path with spaces as one argument.
-            ChildProcess.Start(".\EzUpdate.exe", "/C /PROG=EzTrends /APP=""EzTrends"" /IDIR=""" + Application.ExecutablePath + """", Nothing)
+            ChildProcess.Start(ApplicationDir & "EzUpdate.exe", "/C /PROG=EzTrends /APP=""EzTrends"" /IDIR=""" + Application.ExecutablePath + """", Nothing)
         End Sub
 #End Region
 
@@ -1069,6 +1069,7 @@ Namespace EzTrends
             ' an existing one.
             filenum = FreeFile()
             FileOpen(filenum, fileName, OpenMode.Output, OpenAccess.Write)
+            Try
             str = ""
             ' Values are joined with commas and no trailing comma: headers A, B, C give "A,B,C".
             ' With no rows only the header line is written.
@@ -1094,7 +1095,9 @@ Namespace EzTrends
                 PrintLine(filenum, str)
             Next
 
-            FileClose(filenum)
+            Finally
+                FileClose(filenum)
+            End Try
         End Sub
 
 #End Region
