@@ -33,6 +33,7 @@ Public Class frmMem
            Alias "RegisterDeviceNotification" _
            (IntPtr As System.IntPtr, ByValNotificationFilter As System.IntPtr, Flags As Integer) As System.IntPtr   'HANDLE->System.IntPtr
         Declare Function GetLastError Lib "kernel32.DLL" Alias "GetLastError" () As Integer
+        Declare Function UnregisterDeviceNotification Lib "user32.DLL" Alias "UnregisterDeviceNotification" (Handle As System.IntPtr) As Boolean
 
         <StructLayout(LayoutKind.Sequential)> Public Class DEV_BROADCAST_DEVICEINTERFACE
             Public dbcc_size As Integer
@@ -50,6 +51,16 @@ Public Class frmMem
     End Class
 
 
+
+    Private mDevNotify As IntPtr
+
+    Protected Overrides Sub OnHandleDestroyed(ByVal e As EventArgs)
+        If mDevNotify <> IntPtr.Zero Then
+            frmMem.Win32.UnregisterDeviceNotification(mDevNotify)
+            mDevNotify = IntPtr.Zero
+        End If
+        MyBase.OnHandleDestroyed(e)
+    End Sub
 
     Public Sub RegisterHidNotification()
 
@@ -74,11 +85,14 @@ Public Class frmMem
         Dim hdevnotify As IntPtr
 
         hdevnotify = frmMem.Win32.RegisterDeviceNotification(Me.Handle, pBroadcast, frmMem.Win32.DEVICE_NOTIFY_WINDOW_HANDLE)
+        Dim lastError As Integer = Marshal.GetLastWin32Error()
         Marshal.PtrToStructure(pBroadcast, Broadcast)
+        Marshal.FreeHGlobal(pBroadcast)
+        mDevNotify = hdevnotify
 
         ' A zero handle means registration failed and no arrival messages will come.
         If hdevnotify.ToInt32 = IntPtr.Zero.ToInt32 Then
-            MessageBox.Show(frmMem.Win32.GetLastError.ToString())
+            MessageBox.Show(lastError.ToString())
         End If
     End Sub
     '''USB PEN DEVICE
