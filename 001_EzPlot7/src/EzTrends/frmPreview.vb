@@ -80,6 +80,8 @@ Public Class frmPreview
                               Brushes.Black, _
                               rect.Left, _
                               rect.Top + rect.Height + myFont.GetHeight(e.Graphics))
+        myFont.Dispose()
+        bitMap.Dispose()
     End Sub
 
 End Class
