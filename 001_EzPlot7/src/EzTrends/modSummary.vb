@@ -7,7 +7,7 @@ Namespace EzTrends
         Public SummaryTwin1 As FormSummaryTwin
         ''' <summary>
         ''' Fahrenheit and Celsius pairs. For example 1650 F is (1650-32)*5/9 = 898.9, stored as
-        ''' 899, and 450 F is 232.
+        ''' 899, and 450 F is 232. DIF and CLD are differences, so only the 5/9 applies: 300 F is 167.
         ''' </summary>
         Const EGTLIMITF = 1650
         Const CHTLIMITF = 450
@@ -18,8 +18,8 @@ Namespace EzTrends
         Const EGTLIMITC = 899
         Const CHTLIMITC = 232
         Const OILLIMITC = 110
-        Const DIFLIMITC = 149
-        Const CLDLIMITC = -51
+        Const DIFLIMITC = 167
+        Const CLDLIMITC = -33
         Const CHTLOWC = 66
         ''' <summary>
         ''' These are set by RGB_selection, and callers read them after the call.
@@ -527,11 +527,13 @@ Namespace EzTrends
 
                 ' This is the relative deviation from the cylinder average. The "%" format
                 ' multiplies by 100. Example: 1320 against 1300 gives 0.01538, shown as 1.5 %.
+                If Convert.ToString(ssheet.Item(cylIndex, 1).Value) = "" Then Return ""
                 dell = (Convert.ToDouble(ssheet.Item(cylIndex, 1).Value) - avg) / avg
 
             ElseIf flag = "CHT" Then
                 ' CHT values sit Cyl_Num columns to the right of the matching EGT column.
                 Dim indexC As Integer = RawData1.Cyl_Num + cylIndex
+                If Convert.ToString(ssheet.Item(indexC, 1).Value) = "" Then Return ""
                 dell = (Convert.ToDouble(ssheet.Item(indexC, 1).Value) - avg) / avg
 
             End If
@@ -546,22 +548,29 @@ Namespace EzTrends
 
             Dim sum As Double = 0.0
             Dim cylNum As Integer = RawData1.Cyl_Num
+            Dim cnt As Integer = 0
             Dim i As Integer
             If flag = "EGT" Then
                 For i = 1 To cylNum
                     ' Only row 1 (AVG) of the summary is summed.
-                    sum = sum + Convert.ToInt32(sSheet.Item(i, 1).Value)
+                    If Convert.ToString(sSheet.Item(i, 1).Value) <> "" Then
+                        sum = sum + Convert.ToInt32(sSheet.Item(i, 1).Value)
+                        cnt += 1
+                    End If
                 Next
 
             ElseIf flag = "CHT" Then
 
                 For i = cylNum + 1 To 2 * cylNum
-                    sum = sum + Convert.ToInt32(sSheet.Item(i, 1).Value)
+                    If Convert.ToString(sSheet.Item(i, 1).Value) <> "" Then
+                        sum = sum + Convert.ToInt32(sSheet.Item(i, 1).Value)
+                        cnt += 1
+                    End If
                 Next
 
             End If
 
-            sum /= cylNum
+            sum /= cnt
 
             ' The mean is returned as text rounded to at most two decimals. Callers convert it
             ' back to Double.
@@ -653,6 +662,7 @@ Namespace EzTrends
         ''' 0.015, which fits the RGB_selection(Col) ranges. An empty string throws on Substring.
         ''' </summary>
         Public Function ConvertPercenttoDouble(ByVal str As String) As Double
+            If str = "" Then Return 0
             str = Trim(str.Substring(0, str.Length - 1))
 
             Return Convert.ToDouble(str) / 100
