@@ -30,6 +30,8 @@ Public Class SingleSim
     End Enum
     Private step_idx As Integer
     Public rec_idx As Long = 0
+    ' The record last shown by displayAll, which NRM takes its baselines from.
+    Private disp_idx As Long = 0
     Public total_rec As Long
     Private egt_step, cht_step As Integer
     Private cyl_num As Integer
@@ -117,7 +119,7 @@ Public Class SingleSim
 
     ''' <summary>
     ''' Wraps to the first record so playback loops. After each tick rec_idx already points at the
-    ''' next record to show, never one past the last, which NRM and the cursors read.
+    ''' next record to show, never one past the last, which the cursors read.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         displayAll(rec_idx)
@@ -129,6 +131,7 @@ Public Class SingleSim
     End Sub
 
     Public Sub displayAll(ByVal data_idx As Long)
+        disp_idx = data_idx
         DisplayLedRPM(data_idx)
         DisplayMessage(data_idx)
         ChangeGraphCursorPosition(CInt(data_idx))
@@ -321,7 +324,7 @@ Public Class SingleSim
     End Sub
 
     ''' <summary>
-    ''' Takes the EGT at record rec_idx as each column's baseline and redraws every shown column at
+    ''' Takes the EGT at record disp_idx as each column's baseline and redraws every shown column at
     ''' exactly 10 LEDs. Slots 4 to 6 are refreshed only when their trace is enabled; otherwise they
     ''' keep their earlier value, which starts at 0, and their column is just cleared.
     ''' </summary>
@@ -330,37 +333,37 @@ Public Class SingleSim
         For i = 0 To 6
             Select Case i
                 Case 0
-                    EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(0).DataY(CInt(rec_idx))
+                    EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(0).DataY(CInt(disp_idx))
                     turnOffLed(Led1)
                     turnOnEGTLed(Led1, 10)
                 Case 1
-                    EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(1).DataY(CInt(rec_idx))
+                    EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(1).DataY(CInt(disp_idx))
                     turnOffLed(Led2)
                     turnOnEGTLed(Led2, 10)
                 Case 2
-                    EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(2).DataY(CInt(rec_idx))
+                    EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(2).DataY(CInt(disp_idx))
                     turnOffLed(Led3)
                     turnOnEGTLed(Led3, 10)
                 Case 3
-                    EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(3).DataY(CInt(rec_idx))
+                    EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(3).DataY(CInt(disp_idx))
                     turnOffLed(Led4)
                     turnOnEGTLed(Led4, 10)
                 Case 4
                     turnOffLed(Led5)
                     If OptionCfg.S_TraceCfg(4).enabled Then
-                        EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(4).DataY(CInt(rec_idx))
+                        EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(4).DataY(CInt(disp_idx))
                         turnOnEGTLed(Led5, 10)
                     End If
                 Case 5
                     turnOffLed(Led6)
                     If OptionCfg.S_TraceCfg(5).enabled Then
-                        EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(5).DataY(CInt(rec_idx))
+                        EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(5).DataY(CInt(disp_idx))
                         turnOnEGTLed(Led6, 10)
                     End If
                 Case 6
                     turnOffLed(Led7)
                     If OptionCfg.S_TraceCfg(18).enabled Then
-                        EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(18).DataY(CInt(rec_idx))
+                        EGT_NRM(i) = OptionGraph1.AxiPlotX1.Channel(18).DataY(CInt(disp_idx))
                         turnOnEGTLed(Led7, 10)
                     End If
             End Select
@@ -687,6 +690,7 @@ Public Class SingleSim
         btnRun.Checked = False
         btnRun.Text = "Run"
         rec_idx = 0
+        disp_idx = 0
         ' step_idx is zeroed before resetSimulator so that VisibleDots shows the first dot.
         step_idx = 0
         resetSimulator()
