@@ -186,11 +186,15 @@ Public Class Graph
                         Try
                             m = dataSeries(i).data(x)
                             ' Scans every sample of every channel. Because of >=, a later sample
-                            ' wins a tie, and the peak line goes on axis 0.
+                            ' wins a tie, and the peak line goes on the channel's Y axis.
                             If m <> 2.0E+200 And m >= peak_val Then
                                 peak_val = m
                                 peak_idx = i
-                                peak_axisNum = 0
+                                If AxiPlotX1.Channel(n).YAxisName = AxiPlotX1.YAxis(1).Name Then
+                                    peak_axisNum = 1
+                                Else
+                                    peak_axisNum = 0
+                                End If
                                 peak_name = dataSeries(i).title
                             End If
                         Catch ex As Exception

@@ -173,7 +173,11 @@ Public Class RightGraph
                         If (temppeak <> 2.0E+200) And (temppeak >= peak_val) Then
                             peak_val = temppeak
                             peak_idx = i
-                            peak_axisNum = 0
+                            If AxiPlotX1.get_Channel(idx).YAxisName = AxiPlotX1.get_YAxis(1).Name Then
+                                peak_axisNum = 1
+                            Else
+                                peak_axisNum = 0
+                            End If
                             peak_name = dataSeries(i).title
                         End If
                     Catch ex As Exception
