@@ -735,9 +735,10 @@ Public Class frmOption
 
     ''' <summary>
     ''' The current X range and four Y ranges are pushed before each zoom box, so btZoomBack can
-    ''' restore them in reverse order. The stacks hold entries 0 to 50.
+    ''' restore them in reverse order. The stacks hold entries 0 to 50; a zoom box past them is not pushed.
     ''' </summary>
     Private Sub AxiPlotX1_OnBeforeZoomBox(ByVal sender As Object, ByVal e As AxiPlotLibrary.IiPlotXEvents_OnBeforeZoomBoxEvent) Handles AxiPlotX1.OnBeforeZoomBox
+        If zoom_idx > UBound(x_parm) Then Exit Sub
 
         x_parm(zoom_idx).min = AxiPlotX1.get_XAxis(0).Min
         x_parm(zoom_idx).span = AxiPlotX1.get_XAxis(0).Span
