@@ -726,7 +726,7 @@ Public Class DrawData
                 End Try
 
                 time_arr(idx) = CDbl(dt_xtr.ToOADate)
-                If idx = 0 Then
+                If dt_first = Date.MinValue Then
                     dt_first = CDate(dt_xtr)
                     time_arr_s(idx) = 0
                 Else
@@ -962,7 +962,7 @@ Public Class DrawData
                 If RawData1.GetPlotTime(i) = x_value Then
                     idx = i
                     Exit For
-                ElseIf RawData1.GetPlotTime(i) <= x_value AndAlso RawData1.GetPlotTime(i + 1) >= x_value Then
+                ElseIf i < rec_count - 1 AndAlso RawData1.GetPlotTime(i) <= x_value AndAlso RawData1.GetPlotTime(i + 1) >= x_value Then
                     idx = i + 1
                     Exit For
                 End If
