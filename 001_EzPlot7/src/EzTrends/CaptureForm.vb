@@ -25,6 +25,7 @@ Public Class CaptureForm
         ' The screen area from the control's outer corner includes borders, matching Width and
         ' Height, which are the control's outer size (no user32/gdi32 calls, so it runs on Mono too).
         l_grfx.CopyFromScreen(If(Control.Parent Is Nothing, Control.Location, Control.Parent.PointToScreen(Control.Location)), Point.Empty, Control.Size)
+        l_grfx.Dispose()
 
         Return l_bmp
     End Function
