@@ -989,7 +989,7 @@ Public Class frmArchives
                         Catch EX As Exception
 
                             MessageBox.Show("Copy file failed.", "EzTrends")
-
+                            Exit Sub
                         End Try
 
 
@@ -1060,7 +1060,7 @@ Public Class frmArchives
             ' file is on the Datafolder directory
             txtSource.Text = AbstractFileName
             Me.Refresh()
-            fileOpenInitDir = FileName
+            fileOpenInitDir = System.IO.Path.GetDirectoryName(FileName)
 
             ExpandDatFile(AbstractFileName)
 
