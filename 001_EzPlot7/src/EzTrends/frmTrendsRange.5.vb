@@ -60,7 +60,7 @@ Partial Public Class frmTrendsRange
         Dim e As Exception
 
 
-        If cur_index = pre_idx Then
+        If cur_index = pre_idx AndAlso cur_object Is pre_obj Then
             ' Width 4 marks the highlighted channel and 2 a normal one, so clicking the same
             ' channel again switches its highlight and markers off and on.
             If cur_object.Channel(cur_index).TraceLineWidth = 4 Then
@@ -73,12 +73,12 @@ Partial Public Class frmTrendsRange
         Else
             ' A pre_idx of 1000 means there is no earlier channel to reset.
             If pre_idx <> 1000 Then
-                ' pre_idx is one field shared by both plots, so a failed reset of the earlier
-                ' channel is passed over and the new channel is still highlighted.
+                ' A failed reset of the earlier channel is passed over and the new channel is still
+                ' highlighted.
                 Try
-                    cur_object.Channel(pre_idx).TraceLineWidth = 2
+                    pre_obj.Channel(pre_idx).TraceLineWidth = 2
                     ' make Data Point invisible while clicking a different channel
-                    cur_object.channel(pre_idx).MarkersVisible = False
+                    pre_obj.channel(pre_idx).MarkersVisible = False
                 Catch e
                 End Try
             End If
@@ -86,6 +86,7 @@ Partial Public Class frmTrendsRange
             Call activeDataPoint(cur_object, cur_index)
         End If
         pre_idx = cur_index
+        pre_obj = cur_object
 
     End Sub
 

@@ -128,6 +128,8 @@ Partial Public Class frmTrendsRange
     ''' before InitializeComponent.
     ''' </summary>
     Dim pre_idx As Integer = 1000
+    ' The plot that pre_idx belongs to.
+    Dim pre_obj As Object
 
     ''' <summary>
     ''' Dim at class level makes these Private. All four start at 0 until they are assigned.
