@@ -209,8 +209,9 @@ Public Class FormSummary
 	End Sub
 
 	Private Sub cmdEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdEdit.Click
-		Dim FltInfo As New frmFltInfo
-		FltInfo.ShowDialog()
+		Using FltInfo As New frmFltInfo
+			FltInfo.ShowDialog()
+		End Using
 	End Sub
 
     Private Sub SummarySheet_CellPainting(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles SummarySheet.CellPainting
