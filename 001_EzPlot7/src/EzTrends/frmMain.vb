@@ -613,9 +613,10 @@ Namespace EzTrends
             Try
                 Me.Cursor = Cursors.WaitCursor
                 SummaryTwin1.Show()
-                Me.Cursor = Cursors.Default
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
+            Finally
+                Me.Cursor = Cursors.Default
             End Try
             RawData1.Hide()
             Graph1.Hide()
