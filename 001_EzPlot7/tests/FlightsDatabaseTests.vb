@@ -224,6 +224,7 @@ Public Class FlightsDatabaseTests
             Using cmd As New Mono.Data.Sqlite.SqliteCommand("INSERT INTO FLTFILE (Data_File_ID, Flt_Info, Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime) " &
                                                             "SELECT Data_File_ID, Flt_Info, Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime FROM FLTFILE WHERE Flt_Num = 103", cn)
                 cmd.ExecuteNonQuery()
+                cmd.ExecuteNonQuery() ' three copies of flight 103 in all
             End Using
         End Using
         Tool("Update")

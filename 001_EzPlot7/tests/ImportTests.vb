@@ -96,6 +96,7 @@ Public Class ImportTests
         Assert.Equal("N12345", AircraftID)
         Assert.Equal({103, 0}, {FltID(0), UBound(Flt_File_ID_Arr)})
         Assert.Equal("3/17/2024 4:05:00 PM", FltDate(0) & " " & FltTime(0))
+        Assert.Equal({"F", "GPH"}, {OATUnit(0), FFUnit(0)})
         Assert.Equal(40, CType(RawData1.dgvCsvsheet.DataSource, DataTable).Rows.Count)
     End Sub
 

@@ -50,6 +50,14 @@ Public Class MainWindowTests
         Return chart.XAxis(0).Min + (at.X - p.Left) / p.Width * chart.XAxis(0).Span
     End Function
 
+    ''' <summary>A user's zoom box dragged on the plot area of a chart, corners given as fractions of its width and height.</summary>
+    Private Shared Sub DragZoomBox(ByVal chart As AxiPlotLibrary.AxiPlotX, ByVal x0 As Double, ByVal y0 As Double, ByVal x1 As Double, ByVal y1 As Double)
+        Dim p As Rectangle = CType(chart.GetType().GetMethod("PlotRect", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, Nothing), Rectangle)
+        For Each m In {("OnMouseDown", x0, y0), ("OnMouseMove", (x0 + x1) / 2, (y0 + y1) / 2), ("OnMouseUp", x1, y1)}
+            GetType(Control).GetMethod(m.Item1, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, CInt(p.Left + p.Width * m.Item2), CInt(p.Top + p.Height * m.Item3), 0)})
+        Next
+    End Sub
+
     Private Shared Function Names(ByVal chart As AxiPlotLibrary.AxiPlotX) As String
         Return String.Join(" ", Enumerable.Range(0, chart.ChannelCount).Select(Function(i) chart.Channel(i)).Where(Function(c) c.Visible).Select(Function(c) c.Name))
     End Function
@@ -95,6 +103,8 @@ Public Class MainWindowTests
         Assert.Equal(Graph1.AxiPlotX1.DataCursor(0).Pointer1Position, OptionGraph1.AxiPlotX1.DataCursor(0).Pointer1Position, 6)
         Dim x As Double = If(seconds, RawData1.GetTimeS(row), RawData1.GetTIME(row))
         Assert.Equal(Graph1.AxiPlotX1.XAxis(0).PositionToPercent(x) * 100, Graph1.AxiPlotX1.DataCursor(0).Pointer1Position, 6)
+        Dim last As Double = If(seconds, RawData1.GetTimeS(89), RawData1.GetTIME(89))
+        Assert.Equal(0, RawData1.highlightCsvsheetByvalue(last + 1)) ' past the last record: no row, so row 0
     End Sub
 
     <Fact>
@@ -117,10 +127,7 @@ Public Class MainWindowTests
     Public Sub ZoomBoxSurvivesAReplotAndZoomBackRestoresTheYRangesKeptForTheNextStart()
         LoadFlights("single.dat", 0)
         Dim chart As AxiPlotLibrary.AxiPlotX = Graph1.AxiPlotX1
-        Dim p As Rectangle = CType(chart.GetType().GetMethod("PlotRect", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, Nothing), Rectangle)
-        For Each m In {("OnMouseDown", p.Left + p.Width \ 4, p.Top + p.Height \ 10), ("OnMouseMove", p.Left + p.Width \ 2, p.Top + p.Height \ 3), ("OnMouseUp", p.Left + p.Width * 3 \ 4, p.Top + p.Height * 6 \ 10)}
-            GetType(Control).GetMethod(m.Item1, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(chart, {New MouseEventArgs(MouseButtons.Left, 1, m.Item2, m.Item3, 0)})
-        Next
+        DragZoomBox(chart, 0.25, 0.1, 0.75, 0.6)
         Dim zoomedX As Double = chart.XAxis(0).Min
         Assert.NotEqual("800:1000:200:350", File.ReadAllText(StartDir & "Mlimit.CFG").Trim())
         Using New OnForm(Of frmMAverageSelect)(Sub(f) f.cmdOK.PerformClick())
@@ -129,6 +136,33 @@ Public Class MainWindowTests
         Assert.Equal(zoomedX, chart.XAxis(0).Min)
         Graph1.btZoomBack.PerformClick()
         Assert.Equal({800.0, 1000.0}, {chart.YAxis(0).Min, chart.YAxis(0).Span})
+        Assert.Equal("800:1000:200:350", File.ReadAllText(StartDir & "Mlimit.CFG").Trim())
+    End Sub
+
+    <Fact>
+    Public Sub MoreZoomBoxesThanZoomBackKeepsAreTakenAndZoomBackEndsAtTheFullView()
+        LoadFlights("single.dat", 0)
+        Dim zoomAndBack = Sub(chart As AxiPlotLibrary.AxiPlotX, zoomBack As Button)
+                              Dim fullX As Double = chart.XAxis(0).Min
+                              For n As Integer = 1 To 52
+                                  DragZoomBox(chart, 0.05, 0.05, 0.95, 0.95)
+                              Next
+                              Assert.NotEqual(fullX, chart.XAxis(0).Min)
+                              For n As Integer = 1 To 52
+                                  zoomBack.PerformClick()
+                              Next
+                              Assert.Equal(fullX, chart.XAxis(0).Min)
+                          End Sub
+        zoomAndBack(Graph1.AxiPlotX1, Graph1.btZoomBack)
+        ToolBarClick(2)
+        zoomAndBack(OptionGraph1.AxiPlotX1, OptionGraph1.btZoomBack)
+    End Sub
+
+    <Fact>
+    Public Sub AnEmptyYRangeFileGivesTheDefaultRanges()
+        File.WriteAllText(StartDir & "Mlimit.CFG", "")
+        TestSupport.LoadFlights("single.dat", 0)
+        Assert.Equal({800.0, 1000.0}, {Graph1.AxiPlotX1.YAxis(0).Min, Graph1.AxiPlotX1.YAxis(0).Span})
         Assert.Equal("800:1000:200:350", File.ReadAllText(StartDir & "Mlimit.CFG").Trim())
     End Sub
 

@@ -168,6 +168,8 @@ Public Class SummarySimulatorTests
         sim.btnNRM.PerformClick()
         Assert.Equal("NRM", sim.lblMode.Text)
         Assert.Equal(New String("#"c, 10) & New String("o"c, 9), Leds(sim.Led1))
+        Dim baselines As Integer() = GetType(SingleSim).GetField("EGT_NRM", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(sim)
+        Assert.Equal(CInt(Column("E1").Last()), baselines(0)) ' the record on screen, not the next one
     End Sub
 
     <Fact>
