@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports AxiPlotLibrary
 
 ''' <summary>
-''' The flights database screen (issue 9): frmDisplayFlights, opened from the start menu, lists what
+''' The flights database screen: frmDisplayFlights, opened from the start menu, lists what
 ''' the import stored (single.dat N12345, single4.dat N4CYL, twin.dat N760TW) and works on it with
 ''' Plot, Properties, Delete, Data Trends, Update and Compact. A "restart" is a new screen from the
 ''' start menu, which reads everything back from EzTrends.mdb.

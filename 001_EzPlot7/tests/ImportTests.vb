@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Threading
 
 ''' <summary>
-''' Import (issue 8): the start menu's three ways into frmArchives (data/CSV file, Palm .PDB, memory
+''' Import: the start menu's three ways into frmArchives (data/CSV file, Palm .PDB, memory
 ''' stick) decode a file, list its flights and store them; Load opens the main window. Runs under
 ''' en-US, whose times carry an extra "PM" token.
 ''' </summary>

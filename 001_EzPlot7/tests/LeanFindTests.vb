@@ -1,5 +1,5 @@
 ''' <summary>
-''' Lean find (issue 12): flight 102 of single.dat is loaded as from the command line, Data >
+''' Lean find: flight 102 of single.dat is loaded as from the command line, Data >
 ''' "Analyze Lean Find Data" opens frmLFData, the plot is zoomed to the leaning sweep (records 40-85)
 ''' and Analyze is clicked. The sweep's EGTs peak in the order 3,1,6,2,4,5, fuel flow 13.0 at the
 ''' first peak and 11.0 at the last.

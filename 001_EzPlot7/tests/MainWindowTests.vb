@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Reflection
 
 ''' <summary>
-''' The main window once a flight is loaded (issue 10): graphs, data grid, cursors, moving average,
+''' The main window once a flight is loaded: graphs, data grid, cursors, moving average,
 ''' time format, Config Option, CSV export, Delete Data Row(s) and Flight Description, each reached
 ''' through frmMain's menus and toolbar as a user would after loading from the flight list.
 ''' </summary>

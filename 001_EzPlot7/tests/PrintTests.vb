@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Reflection
 
 ''' <summary>
-''' File > Print (issue 13): a flight is loaded as from the command line, a view is opened from the
+''' File > Print: a flight is loaded as from the command line, a view is opened from the
 ''' menus, and File > Print captures it from the screen into the preview. The tests need no printer.
 ''' </summary>
 Public Class PrintTests

@@ -2,7 +2,7 @@ Imports System.Drawing
 Imports System.Reflection
 
 ''' <summary>
-''' Flight summaries and engine simulators (issue 11): a flight is loaded as from the command line,
+''' Flight summaries and engine simulators: a flight is loaded as from the command line,
 ''' then the Flight Summaries and View > Simulator menus are used. Expected values come from the
 ''' data grid the flight fills (RawData1), the rules from the notes: P mode lights (EGT-800)/47+1
 ''' LEDs from the bottom, the CHT marker sits at (CHT-250)/22+1, dark inside the bar.
