@@ -673,9 +673,6 @@ alldone:
         separator = Threading.Thread.CurrentThread.CurrentCulture.DateTimeFormat.DateSeparator.ToString()
         If separator <> slash_str Then
 
-            read_datetime = oneFlt.flt_datetime.ToString()
-
-            Dim day_strs() As String = Split(read_datetime, separator)
             read_datetime = oneFlt.flt_datetime.ToString("MM/dd/yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
 
 

@@ -1957,7 +1957,6 @@ Public Class frmDisplayFlights
         Dim cmd As String
         Dim temp As String
         Dim dateformat As String
-        Dim temp_arr() As String
         Dim hr_meri As String
         Dim flt_info As flt_data
         flt_info = parseFltInfo(cur_flt_info)
@@ -1969,9 +1968,6 @@ Public Class frmDisplayFlights
         ' culture. For example, 25 November 2002 at 14:30 gives "11/25/2002 14:30:00".
         If dateformat <> "/" Then
             temp = flt_info.flt_datetime.ToString("MM/dd/yyyy HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
-            temp_arr = Split(temp, "/")
-            '11/25/2002 copare with cur date format
-            temp = temp_arr(0) & "/" & temp_arr(1) & "/" & temp_arr(2)
             cmd = "insert into FLTFILE(Data_File_ID, Flt_Info,Flt_Num, Flt_Interval, Flt_Duration, Start_DateTime)" & _
             "values ( " & cur_file_id & ", '" & sqlStr(cur_flt_info) & "', " & flt_info.flt_num & ", " & flt_info.flt_interval & _
             ", '" & flt_info.flt_duration & "', " & "#" & temp & "#" & ")"
