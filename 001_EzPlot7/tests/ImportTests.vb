@@ -101,12 +101,28 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Public Sub ACsvRowWithNoTimeIsPlottedInSecondsToo()
+        Dim lines As String() = File.ReadAllLines(DataFile("export.csv"))
+        lines(11) = lines(11).Substring(lines(11).IndexOf(","c)) ' record 4 loses its time
+        File.WriteAllLines(WorkDir & "gap.csv", lines)
+        Open(frmArchives.FileType.DAT_CSV, WorkDir & "gap.csv")
+        MainForm.menuSeconds.PerformClick()
+        Assert.Equal(234, Graph1.AxiPlotX1.Channel(0).DataX(39))
+    End Sub
+
+    <Fact>
     Public Sub APalmFileIsConvertedIntoTheAircraftFolder()
         File.WriteAllText(StartDir & "palmUser.CFG", WorkDir) ' the folder the folder dialog saves
         Open(frmArchives.FileType.PDB, DataFile("single.pdb"))
         Assert.True(File.Exists(DataFolderDir & "N12345/single.JPI"))
         Assert.Equal(3, frmArchives1.lstFlights.Items.Count)
         Assert.Equal("single.JPI", DbRows("SELECT File_Name FROM DATAFILE").Rows(0)(0))
+        ' one without the "$U," user header is refused as no Palm file
+        File.WriteAllText(WorkDir & "other.pdb", "no user header")
+        Using w As New DialogWatcher
+            Open(frmArchives.FileType.PDB, WorkDir & "other.pdb")
+            Assert.Equal({"Invalid PDB File!"}, w.Seen)
+        End Using
     End Sub
 
     <Fact>
@@ -127,15 +143,28 @@ Public Class ImportTests
         Assert.Equal({"R1.TELVERIA", "R1.JPI"}, DbRows("SELECT File_Name FROM DATAFILE").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
     End Sub
 
-    <Fact>
-    Public Sub TwinRightDifSpansAllSixRightCylinders()
+    <Theory>
+    <InlineData("twin.dat", 21, 6)>
+    <InlineData("t960.dat", 31, 9)>
+    Public Sub TwinRightDifSpansAllRightCylinders(ByVal name As String, ByVal flight As Integer, ByVal cylinders As Integer)
         Dim d As New Decomp
-        d.SelectFile(DataFile("twin.dat"))
+        d.SelectFile(DataFile(name))
         d.ScanFile()
-        d.OpenFlight(21)
+        d.OpenFlight(flight)
         Dim cols As String() = d.ReadRecord().Split(","c)
         Dim row As String() = d.ReadRecord().Split(","c)
-        Dim re As Integer() = Enumerable.Range(1, 6).Select(Function(i) CInt(row(Array.IndexOf(cols, "RE" & i)))).ToArray()
+        Dim re As Integer() = Enumerable.Range(1, cylinders).Select(Function(i) CInt(row(Array.IndexOf(cols, "RE" & i)))).ToArray()
         Assert.Equal(re.Max() - re.Min(), CInt(row(Array.IndexOf(cols, "RDIF"))))
+    End Sub
+
+    <Fact>
+    Public Sub AFlightOpenedAfterTheScanStartsFromItsOwnHeaderPosition()
+        Dim d As New Decomp
+        d.SelectFile(DataFile("t960.dat"))
+        d.ScanFile() ' flight 32, with another start position, is scanned last
+        d.OpenFlight(31)
+        Dim cols As String() = d.ReadRecord().Split(","c)
+        Dim row As String() = d.ReadRecord().Split(","c)
+        Assert.Equal({"N42.15.63", "W072.18.42"}, {row(Array.IndexOf(cols, "LAT")), row(Array.IndexOf(cols, "LNG"))})
     End Sub
 End Class

@@ -754,8 +754,8 @@ Public Class Decomp
             FileClose(tempArr)
             Fptr = 0
             While (Fptr < Binsize)
-                If ((Binfile(Fptr) = Asc("$")) And _
-                    (Binfile(Fptr + 1) = Asc("U")) And _
+                If ((Binfile(Fptr) = Asc("$")) AndAlso _
+                    (Binfile(Fptr + 1) = Asc("U")) AndAlso _
                     (Binfile(Fptr + 2) = Asc(","))) Then
                     Exit While
                 Else
@@ -2041,12 +2041,12 @@ Nextrec:
 
         Flt_State = 3
 
-        'assign options for single, piston series, EDM 930 engine id
-        Call init_arrays()
         Fptr = Flights(Curr_Fltid).start
         End_Of_Flight = Fptr + Flights(Curr_Fltid).size
         ' This also leaves Fptr at the first data record, where ReadRecord continues.
         scan_flight_header(Curr_Fltid)
+        'assign options for single, piston series, EDM 930 engine id
+        Call init_arrays()
 
         Dim time As String
         time = Flights(Curr_Fltid).time
@@ -2502,7 +2502,7 @@ Nextrec:
                             End If
                         End If
 
-                        If (hdr_idx >= 42 And hdr_idx <= 50) Then
+                        If (hdr_idx >= 43 And hdr_idx <= 51) Then
                             If (Data_Bytes(lo_byte, lo_bit).is_valid) Then
                                 If (data_carrier < min_right) Then min_right = data_carrier
                                 If (data_carrier > max_right) Then max_right = data_carrier

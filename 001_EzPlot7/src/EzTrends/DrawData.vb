@@ -67,9 +67,9 @@ Public Class DrawData
             Return time_arr(CInt(idx))
         End Get
     End Property
-    Public ReadOnly Property GetTimeS(ByVal idx As Long) As Long
+    Public ReadOnly Property GetTimeS(ByVal idx As Long) As Double
         Get
-            Return CLng(Math.Round(time_arr_s(CInt(idx))))
+            Return time_arr_s(CInt(idx))
         End Get
     End Property
     ' The time on the plots' X axis: seconds with ShowSeconds, else GetTIME.
@@ -752,7 +752,7 @@ Public Class DrawData
         Return s
     End Function
     ''' <summary>
-    ''' GetTimeS rounds each value, so the total is a whole number of seconds between the first and
+    ''' GetTimeS holds whole seconds, so the total is a whole number of seconds between the first and
     ''' last rows.
     ''' </summary>
     Public Function CalculateTotalSeconds() As Long

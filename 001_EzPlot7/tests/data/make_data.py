@@ -3,11 +3,13 @@
 
 Format as 001_EzPlot7/src/EzTrends/Decomp.vb reads it: "$X,...*HH" CRLF header lines up to $L,
 then the flights back to back: a flight header (big-endian words) and delta-coded data records.
-All files are old protocol (model < 900, one flag byte per record).
+All files but t960.dat are old protocol (model < 900, one flag byte per record); t960.dat is new protocol
+(model 960: two-byte flag words, groups 8-15, five config words, start LAT/LNG in each flight header).
 
   single.dat   N12345, EDM 700 SW 250 (XOR checksums), 6 cyl; flights 101, 102 (lean find), 103
   single4.dat  N4CYL,  EDM 800 SW 310 (sum checksums), 4 cyl; flights 7, 8 (flight 8 holds one repeat record)
   twin.dat     N760TW, EDM 760 SW 150 (sum checksums), twin 6+6 cyl; flights 21, 22
+  t960.dat     N960TW, EDM 960 SW 108 build 480 (XOR checksums), twin 9+9 cyl, LAT/LNG; flights 31, 32 (RE9 hottest)
   damaged.dat  single.dat without its $F line: SelectFile gives "Missing File Header!"
   badrec.dat   single4.dat with one data byte of flight 8 changed: ReadRecord stops at record 20 with
                "Invalid Data Record - Flt #8 Rec #20"
@@ -60,6 +62,25 @@ CFG_SINGLE6 = (0xF8FD, 0x4E11)
 CFG_SINGLE4 = (0x783D, 0x0E10)   # E1-E4, C1-C4, no MAP
 CFG_TWIN = (0xF8FD, 0x0E11)
 
+# EDM960 (init_strings_for_EDM960): groups 8-15 hold E7-E9, C7-C9, BAT2, the hour meters and LAT/LNG
+T960 = {}
+for i in range(9):
+    T960["LE%d" % (i + 1)] = (0, i, 6, i, 1) if i < 6 else (13, i - 6, 13, i - 2, 1)
+    T960["RE%d" % (i + 1)] = (3, i, 7, i, 1) if i < 6 else (14, i - 6, 14, i - 2, 1)
+    T960["LC%d" % (i + 1)] = (1, i, None, None, 1) if i < 6 else (15, i - 6, None, None, 1)
+    T960["RC%d" % (i + 1)] = (4, i, None, None, 1) if i < 6 else (15, i - 2, None, None, 1)
+T960.update({k: TWIN[k] for k in ("LCLD", "LOILT", "RCLD", "ROILT", "LRPM", "RRPM", "BAT", "OAT", "MARK")})
+T960.update({"LHRS": (9, 6, 9, 7, 10), "RHRS": (12, 6, 12, 7, 10), "BAT2": (8, 1, None, None, 10),
+             "LAT": (10, 7, 10, 2, 1), "LNG": (10, 6, 10, 1, 1)})
+T960_ORDER = (["LE%d" % i for i in range(1, 10)] + ["LC%d" % i for i in range(1, 10)] +
+              ["LOILT", "LDIF", "LCLD", "LRPM", "LHRS"] + ["RE%d" % i for i in range(1, 10)] +
+              ["RC%d" % i for i in range(1, 10)] + ["ROILT", "RDIF", "RCLD", "RRPM", "RHRS", "OAT", "BAT", "BAT2",
+                                                    "LAT", "LNG", "MARK"])
+# cfg0 bit 0 = DIF/CLD/HRS/BAT/BAT2/MARK, bits 2-10 = E1-E9, bits 11-15 = C1-C5; cfg1 bits 0-3 = C6-C9,
+# bit 4 = OILT, bit 9 = OAT, bit 10 = RPM; cfg2, cfg3 = 0 (no HYD/HYD2; no FF, which would bring FF2);
+# cfg4 bits 3, 4 = LAT, LNG (with build 472-599 the flight header then carries the start LAT/LNG)
+CFG_T960 = (0xFFFD, 0x061F, 0, 0, 0x0018)
+
 
 # ---------------------------------------------------------------- bytes
 def line(body):
@@ -83,25 +104,28 @@ def check_byte(bs, mode):
     return (-sum(bs)) & 0xFF
 
 
-def flight_header(fid, cfg, when, interval, mode, fuelunit=0, hp=0x20):
-    # hp bit 5 = OAT in deg F for models below 900
+def flight_header(fid, cfg, when, interval, mode, fuelunit=0, hp=0x20, pos=None):
+    # hp bit 5 = OAT in deg F for models below 900; new protocol: five cfg words, then pos (start LAT, LNG)
     date = when.day | (when.month << 5) | ((when.year % 100) << 9)
     tim = (when.second // 2) | (when.minute << 5) | (when.hour << 11)
-    h = w(fid) + w(cfg[0]) + w(cfg[1]) + bytes([fuelunit, hp]) + w(interval) + w(date) + w(tim)
+    h = w(fid) + b"".join(w(c) for c in cfg) + (struct.pack(">ii", pos["LAT"], pos["LNG"]) if pos else b"")
+    h += bytes([fuelunit, hp]) + w(interval) + w(date) + w(tim)
     return h + bytes([check_byte(h, mode)])
 
 
-def encode_records(rows, cols, mode, repeats=None):
+def encode_records(rows, cols, mode, repeats=None, new=False, start=None):
     """rows: list of dict name -> stored integer (tenths for scale-10 columns). Returns the record bytes.
     Every running total starts at 240 (HP at 0), so the first record carries value - 240.
-    repeats: {row index: n} -> that record carries repeat count n (the row before it is shown n more times)."""
+    repeats: {row index: n} -> that record carries repeat count n (the row before it is shown n more times).
+    new: new protocol (two-byte flag words, groups 8-15); start: running totals that start elsewhere (LAT, LNG)."""
     repeats = repeats or {}
     prev = {n: (0 if n == "HP" else 240) for n in cols}
+    prev.update(start or {})
     out = b""
     for r, row in enumerate(rows):
-        ctrl = [0] * 8
-        sign = [0] * 8
-        data = [[None] * 8 for _ in range(8)]
+        ctrl = [0] * 16
+        sign = [0] * 16
+        data = [[None] * 8 for _ in range(16)]
         for n, (g, b, hg, hb, _) in cols.items():
             d = row[n] - prev[n]
             if d == 0:
@@ -118,11 +142,11 @@ def encode_records(rows, cols, mode, repeats=None):
                 ctrl[hg] |= 1 << hb
                 data[hg][hb] = hi
             prev[n] = row[n]
-        flags = sum(1 << g for g in range(8) if ctrl[g])
-        rec = bytes([flags, flags, repeats.get(r, 0)])
-        rec += bytes(ctrl[g] for g in range(8) if ctrl[g])
-        rec += bytes(sign[g] for g in range(8) if ctrl[g] and g not in (6, 7))
-        for g in range(8):
+        flags = sum(1 << g for g in range(16) if ctrl[g])
+        rec = (w(flags) * 2 if new else bytes([flags, flags])) + bytes([repeats.get(r, 0)])
+        rec += bytes(ctrl[g] for g in range(16) if ctrl[g])
+        rec += bytes(sign[g] for g in range(16) if ctrl[g] and g not in (6, 7))
+        for g in range(16):
             for b in range(8):
                 if ctrl[g] & (1 << b):
                     rec += bytes([data[g][b]])
@@ -131,16 +155,20 @@ def encode_records(rows, cols, mode, repeats=None):
     return out
 
 
-def build_file(acid, model, sw, cfg, flights, mode, download, created_with=None, drop=None):
-    """flights: list of (id, start datetime, rows, cols, repeats). drop: header code to leave out (damaged file)."""
+def build_file(acid, model, sw, cfg, flights, mode, download, created_with=None, drop=None, build=None):
+    """flights: list of (id, start datetime, rows, cols, repeats[, start LAT/LNG]). drop: header code to leave out
+    (damaged file). build: firmware build number, written after sw in $C with beta 0."""
     blobs = []
-    for fid, when, rows, cols, reps in flights:
-        fl = flight_header(fid, cfg, when, 6, mode) + encode_records(rows, cols, mode, reps)
+    for fid, when, rows, cols, reps, *pos in flights:
+        pos = pos[0] if pos else None
+        fl = (flight_header(fid, cfg, when, 6, mode, pos=pos) +
+              encode_records(rows, cols, mode, reps, new=model >= 900, start=pos))
         if len(fl) % 2:
             fl += b"\0"                      # sizes are in 16-bit words
         blobs.append((fid, fl))
     hdr = [("U", "U,%s" % acid), ("A", "A,155,130,500,450,60,1650,230,90"),
-           ("C", "C,%d,%d,%d,0,%d,%d" % (model, cfg[0], cfg[1] | 0x1000, 0x2000, sw)),  # 0x1000: engine F, 0x2000: OAT F
+           ("C", "C,%d,%d,%d,0,%d,%d" % (model, cfg[0], cfg[1] | 0x1000, 0x2000, sw) +  # 0x1000: engine F, 0x2000: OAT F
+            (",%d,0" % build if build else "")),
            ("F", "F,0,53,0,0,0"),            # fuel unit 0 = GPH, values in tenths
            ("T", "T,%d,%d,%d,%d,%d,0" % (download.month, download.day, download.year % 100, download.hour,
                                          download.minute))]
@@ -158,9 +186,10 @@ def clamp_row(row):
     return {k: int(round(v)) for k, v in row.items()}
 
 
-def fix_lo_zero(rows, cols):
+def fix_lo_zero(rows, cols, start=None):
     """Nudges a value by 1 where its delta would be a multiple of 256 (raw lo byte 0 = invalid)."""
     prev = {n: (0 if n == "HP" else 240) for n in cols}
+    prev.update(start or {})
     for row in rows:
         for n in cols:
             if row[n] != prev[n] and abs(row[n] - prev[n]) % 256 == 0:
@@ -249,12 +278,12 @@ def single_leanfind(rng, n=120):
     return rows
 
 
-def twin_flight(rng, n):
+def twin_flight(rng, n, ncyl=6):
     rows, lusd, rusd = [], 0.0, 0.0
-    le = [1330, 1352, 1341, 1365, 1338, 1349]
-    re = [1344, 1336, 1358, 1347, 1329, 1361]
-    lc = [335, 342, 351, 338, 346, 340]
-    rc = [339, 348, 336, 352, 341, 345]
+    le = [1330, 1352, 1341, 1365, 1338, 1349, 1357, 1334, 1346]
+    re = [1344, 1336, 1358, 1347, 1329, 1361, 1340, 1352, 1398]   # RE9 (ncyl 9) is always the hottest right EGT
+    lc = [335, 342, 351, 338, 346, 340, 344, 337, 349]
+    rc = [339, 348, 336, 352, 341, 345, 343, 350, 338]
     for r in range(n):
         ph = r / (n - 1)
         if ph < 0.2:
@@ -268,7 +297,7 @@ def twin_flight(rng, n):
         lusd += lff / 10 * 6 / 3600
         rusd += rff / 10 * 6 / 3600
         row = {}
-        for c in range(6):
+        for c in range(ncyl):
             row["LE%d" % (c + 1)] = le[c] + lift + rng.randint(-3, 3)
             row["RE%d" % (c + 1)] = re[c] + lift + rng.randint(-3, 3)
             row["LC%d" % (c + 1)] = lc[c] + lift / 3 + rng.randint(-1, 1)
@@ -288,6 +317,12 @@ def vb_str(v):
     return (" %d" % v) if v >= 0 else ("%d" % v)
 
 
+def vb_pos(v, hemi):
+    # LAT/LNG: hundredths of a minute -> N42.15.50 / W072.18.25
+    m = abs(v)
+    return "%s%0*d.%02d.%02d" % (hemi[v < 0], 2 if hemi == "NS" else 3, m // 6000, m % 6000 // 100, m % 100)
+
+
 def us_time(t):
     return "%d/%d/%d %d:%02d:%02d %s" % (t.month, t.day, t.year, (t.hour % 12) or 12, t.minute, t.second,
                                          "PM" if t.hour >= 12 else "AM")
@@ -302,12 +337,14 @@ def expected_rows(rows, cols, order, start, repeats=None, twin=False):
         vals = []
         for name in order:
             if name in ("DIF", "LDIF"):
-                e = [row[k] for k in (["E%d" % i for i in range(1, 10)] if not twin else ["LE%d" % i for i in range(1, 7)])
+                e = [row[k] for k in (["E%d" % i for i in range(1, 10)] if not twin else ["LE%d" % i for i in range(1, 10)])
                      if k in row]
                 vals.append(vb_str(max(e) - min(e)))
             elif name == "RDIF":
-                e = [row["RE%d" % i] for i in range(1, 7)]
+                e = [row["RE%d" % i] for i in range(1, 10) if "RE%d" % i in row]
                 vals.append(vb_str(max(e) - min(e)))
+            elif name in ("LAT", "LNG"):
+                vals.append(vb_pos(row[name], "NS" if name == "LAT" else "EW"))
             elif name == "MARK":
                 vals.append({0: "", 1: "X"}[row[name]])
             elif cols[name][4] == 10:
@@ -385,11 +422,22 @@ def main(write_expected=False):
     f22 = fix_lo_zero(twin_flight(rng, 64), TWIN)
     twin = [(21, S(2024, 6, 10, 7, 30, 0), f21, TWIN, None), (22, S(2024, 6, 11, 13, 5, 40), f22, TWIN, None)]
     twin_dat = build_file("N760TW", 760, 150, CFG_TWIN, twin, "sum", S(2024, 6, 12, 18, 0))
+    # t960.dat (new protocol; each flight starts at its own header LAT/LNG, in hundredths of a minute)
+    t960 = []
+    for fid, when, pos in ((31, S(2024, 7, 1, 8, 15, 0), {"LAT": 253550, "LNG": -433825}),     # N42.15.50 W072.18.25
+                           (32, S(2024, 7, 2, 15, 40, 30), {"LAT": 203640, "LNG": -710430})):  # N33.56.40 W118.24.30
+        rows = twin_flight(rng, 10, ncyl=9)
+        for r, row in enumerate(rows):
+            row.update({"LAT": pos["LAT"] + 13 * (r + 1), "LNG": pos["LNG"] - 17 * (r + 1), "LHRS": 12345 + fid,
+                        "RHRS": 11872 + fid, "BAT2": 281})
+        t960.append((fid, when, fix_lo_zero(rows, T960, pos), T960, None, pos))
+    t960_dat = build_file("N960TW", 960, 108, CFG_T960, t960, "xor", S(2024, 7, 3, 12, 0), build=480)
 
     files = {
         "single.dat": single_dat,
         "single4.dat": single4_dat,
         "twin.dat": twin_dat,
+        "t960.dat": t960_dat,
         "damaged.dat": build_file("N12345", 700, 250, CFG_SINGLE6, single[:1], "xor", S(2024, 3, 20, 10, 5), drop="F"),
         "single.pdb": palm_wrap(single_dat),
         "export.csv": csv_export("N12345", 700, 250, 103, single[2][1], f103, SINGLE, SINGLE_ORDER,
@@ -405,10 +453,10 @@ def main(write_expected=False):
         with open(os.path.join(HERE, name), "wb") as fh:
             fh.write(data)
     if write_expected:  # expected ReadRecord output (en-US) for checking the decoder, into the given folder
-        for fid, start, rows, cols, reps in single + four + twin:
-            order = TWIN_ORDER if cols is TWIN else (O4 if cols is C4 else SINGLE_ORDER)
+        for fid, start, rows, cols, reps, *_ in single + four + twin + t960:
+            order = T960_ORDER if cols is T960 else TWIN_ORDER if cols is TWIN else (O4 if cols is C4 else SINGLE_ORDER)
             with open(os.path.join(write_expected, "flt%d.txt" % fid), "w") as fh:
-                fh.write("\n".join(expected_rows(rows, cols, order, start, reps, twin=cols is TWIN)) + "\n")
+                fh.write("\n".join(expected_rows(rows, cols, order, start, reps, twin=cols in (TWIN, T960))) + "\n")
 
 
 if __name__ == "__main__":

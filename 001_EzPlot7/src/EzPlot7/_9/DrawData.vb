@@ -70,10 +70,7 @@ Partial Public Class DrawData
         End Get
     End Property
 
-    ''' <summary>
-    ''' The Double is converted to Long on return, so fractions are rounded.
-    ''' </summary>
-    Public ReadOnly Property getTimeS(ByVal idx As Long) As Long
+    Public ReadOnly Property getTimeS(ByVal idx As Long) As Double
         Get
             Return time_arr_s(idx)
         End Get
