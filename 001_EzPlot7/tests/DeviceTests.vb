@@ -59,6 +59,22 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
+    Public Sub StartTimesKeepTheirMinutesWhereTimeAndDateShareASeparator()
+        Dim culture As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("fi-FI") ' 17.3.2024 16.05.20
+        Using w As New DialogWatcher
+            Try
+                Store(Arrive(), "Copy and Decompress")
+            Finally
+                Threading.Thread.CurrentThread.CurrentCulture = culture
+            End Try
+            Assert.Empty(w.Seen)
+        End Using
+        Dim starts As DataTable = DbRows("SELECT Start_DateTime FROM FLTFILE WHERE Flt_Num = 102")
+        Assert.Equal("2024-03-16 14:30:20", CDate(starts.Rows(0)(0)).ToString("yyyy-MM-dd HH:mm:ss"))
+    End Sub
+
+    <Fact>
     Public Sub MoveKeepsTheStickFileWhenTheUserDeclinesTheNewName()
         Dim f As frmAction = Arrive()
         Directory.CreateDirectory(DataFolderDir & "N12345")

@@ -483,12 +483,13 @@ Public Class frmAction
 
         date_separator = Nothing
         cur_system_date_separator = System.Threading.Thread.CurrentThread.CurrentCulture.DateTimeFormat.DateSeparator.ToString
-        ' Rebuilds the date with "/" from the first three pieces split on the culture separator.
-        ' For separator ".", "d.m.yyyy h:mm" becomes "d/m/yyyy h:mm".
+        ' Rebuilds the date with "/" from the first three pieces split on the culture separator;
+        ' the third keeps the rest, so a time with the same separator stays whole.
+        ' For separator ".", "d.m.yyyy h.mm.ss" becomes "d/m/yyyy h.mm.ss".
         If cur_system_date_separator <> standard_date_separator Then
             datetime = cur_flt_data.flt_datetime.ToString
             Dim date_array As String()
-            date_array = Split(datetime, cur_system_date_separator, , CompareMethod.Binary)
+            date_array = Split(datetime, cur_system_date_separator, 3, CompareMethod.Binary)
             datetime = date_array(0) & standard_date_separator & date_array(1) & standard_date_separator & date_array(2)
             date_separator = datetime
         Else
