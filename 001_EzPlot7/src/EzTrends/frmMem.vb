@@ -27,7 +27,7 @@ Public Class frmMem
 
 #End Region
 
-        Public Shared GUID_IO_MEDIA_ARRIVAL As System.Guid    'GUID->System.Guid
+        Public Shared GUID_IO_MEDIA_ARRIVAL As System.Guid = New System.Guid("A5DCBF10-6530-11D2-901F-00C04FB951ED")    'GUID->System.Guid
 
         Public Declare Function RegisterDeviceNotification Lib "user32.DLL" _
            Alias "RegisterDeviceNotification" _
