@@ -505,7 +505,6 @@ namespace GALDALOR.Instruments.LED
             base.OnKeyDown(e);
             if (this._keyboardControl)
             {
-                int oldValue = this._value;
                 switch (e.KeyCode)
                 {
                     case Keys.Home:
@@ -551,15 +550,9 @@ namespace GALDALOR.Instruments.LED
                         this.Value += this._largeStep;
                         break;
 
-                    // Unhandled keys return at once, so no extra Change is raised.
+                    // Unhandled keys return at once; the Value setter has raised Change.
                     default:
                         return;
-                }
-                // The Value setter has already raised Change, so a real change raises it a second
-                // time here.
-                if (oldValue != this._value)
-                {
-                    this.FireChange(new EventArgs());
                 }
             }
         }
@@ -674,7 +667,6 @@ namespace GALDALOR.Instruments.LED
         {
             if (this._mouseControl)
             {
-                int oldValue = this._value;
                 // Only the sign of the delta matters; each wheel event moves one small step
                 // whatever its size.
                 float delta = ((float) e.Delta) / 360f;
@@ -685,10 +677,6 @@ namespace GALDALOR.Instruments.LED
                 else
                 {
                     this.Value -= this._smallStep;
-                }
-                if (oldValue != this._value)
-                {
-                    this.FireChange(new EventArgs());
                 }
             }
             base.OnMouseWheel(e);
@@ -708,9 +696,8 @@ namespace GALDALOR.Instruments.LED
             }
             else
             {
-                // An index of 0, from a point before the start, gives a shift of -1; C# masks the
-                // count to 31, so bit 31 is toggled.
-                int mask = 1 << (index - 1);
+                // An index of 0, from a point before the start, has no bit and toggles nothing.
+                int mask = index > 0 ? 1 << (index - 1) : 0;
                 if ((this._value & mask) == mask)
                 {
                     this._value ^= mask;

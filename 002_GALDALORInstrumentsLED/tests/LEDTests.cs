@@ -193,6 +193,33 @@ public class LEDTests
         Assert.Equal(3, changes);
     }
 
+    class Driven : LEDControl
+    {
+        public void Key(Keys key) => OnKeyDown(new KeyEventArgs(key));
+        public void Wheel(int delta) => OnMouseWheel(new MouseEventArgs(MouseButtons.None, 0, 0, 0, delta));
+        public void Press(int x, int y) => OnMouseDown(new MouseEventArgs(MouseButtons.Left, 1, x, y, 0));
+    }
+
+    // Driven by the user: one Change per step, and a binary-mode press before the first segment
+    // toggles no bit.
+    [Fact]
+    public void Keys_and_the_wheel_raise_one_Change_a_step_and_a_press_before_the_start_toggles_nothing()
+    {
+        var led = new Driven { Size = new Size(160, 20), BackColor = Color.Black, KeyboardControl = true, MouseControl = true };
+        led.Styles.Create("Style1", "[none]", "[none]", Color.Red, Color.Blue, LEDShapeStyle.Rectangle);
+        led.NumLeds = 8;
+        int changes = 0;
+        led.Change += delegate { changes++; };
+        led.Key(Keys.Right);
+        led.Wheel(120);
+        Assert.Equal(2, led.Value);
+        Assert.Equal(2, changes);
+        led.Mode = LEDMode.BinaryMode;
+        led.Value = 5;
+        led.Press(-10, 10);
+        Assert.Equal(5, led.Value);
+    }
+
     // As the simulators use it: designer set-up between BeginInit/EndInit, Styles on = off colour,
     // segments switched one by one by StyleID, in a 19-segment column.
     [Fact]
