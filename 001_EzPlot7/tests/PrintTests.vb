@@ -29,6 +29,8 @@ Public Class PrintTests
                                         Next
                                     End Sub
             closer.Start()
+            ' The capture reads the screen; new windows cascade, so after many tests this one is put back on it.
+            MainForm.Location = Point.Empty
             MainForm.menuFilePrint.PerformClick()
         End Using
         Return shown
