@@ -143,28 +143,29 @@ Public Class ImportTests
         Assert.Equal({"R1.TELVERIA", "R1.JPI"}, DbRows("SELECT File_Name FROM DATAFILE").Rows.Cast(Of DataRow).Select(Function(r) r(0)))
     End Sub
 
-    <Theory>
-    <InlineData("twin.dat", 21, 6)>
-    <InlineData("t960.dat", 31, 9)>
-    Public Sub TwinRightDifSpansAllRightCylinders(ByVal name As String, ByVal flight As Integer, ByVal cylinders As Integer)
+    ''' <summary>Decodes a flight as the program opens it; gives its first record's value of a column by name.</summary>
+    Private Function FirstRecord(ByVal name As String, ByVal flight As Integer) As Func(Of String, String)
         Dim d As New Decomp
         d.SelectFile(DataFile(name))
         d.ScanFile()
         d.OpenFlight(flight)
         Dim cols As String() = d.ReadRecord().Split(","c)
         Dim row As String() = d.ReadRecord().Split(","c)
-        Dim re As Integer() = Enumerable.Range(1, cylinders).Select(Function(i) CInt(row(Array.IndexOf(cols, "RE" & i)))).ToArray()
-        Assert.Equal(re.Max() - re.Min(), CInt(row(Array.IndexOf(cols, "RDIF"))))
+        Return Function(col) row(Array.IndexOf(cols, col))
+    End Function
+
+    <Theory>
+    <InlineData("twin.dat", 21, 6)>
+    <InlineData("t960.dat", 31, 9)>
+    Public Sub TwinRightDifSpansAllRightCylinders(ByVal name As String, ByVal flight As Integer, ByVal cylinders As Integer)
+        Dim value As Func(Of String, String) = FirstRecord(name, flight)
+        Dim re As Integer() = Enumerable.Range(1, cylinders).Select(Function(i) CInt(value("RE" & i))).ToArray()
+        Assert.Equal(re.Max() - re.Min(), CInt(value("RDIF")))
     End Sub
 
     <Fact>
     Public Sub AFlightOpenedAfterTheScanStartsFromItsOwnHeaderPosition()
-        Dim d As New Decomp
-        d.SelectFile(DataFile("t960.dat"))
-        d.ScanFile() ' flight 32, with another start position, is scanned last
-        d.OpenFlight(31)
-        Dim cols As String() = d.ReadRecord().Split(","c)
-        Dim row As String() = d.ReadRecord().Split(","c)
-        Assert.Equal({"N42.15.63", "W072.18.42"}, {row(Array.IndexOf(cols, "LAT")), row(Array.IndexOf(cols, "LNG"))})
+        Dim value As Func(Of String, String) = FirstRecord("t960.dat", 31) ' flight 32 has another start position
+        Assert.Equal({"N42.15.63", "W072.18.42"}, {value("LAT"), value("LNG")})
     End Sub
 End Class

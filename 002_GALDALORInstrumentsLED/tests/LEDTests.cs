@@ -12,9 +12,11 @@ using LEDControl = GALDALOR.Instruments.LED.LED;
 // Rows read left to right; columns read top to bottom.
 public class LEDTests
 {
-    static LEDControl Make(int n, int w, int h, LEDMode mode = LEDMode.StepMode)
+    static LEDControl Make(int n, int w, int h, LEDMode mode = LEDMode.StepMode) => Make<LEDControl>(n, w, h, mode);
+
+    static T Make<T>(int n, int w, int h, LEDMode mode = LEDMode.StepMode) where T : LEDControl, new()
     {
-        var led = new LEDControl { Size = new Size(w, h), Mode = mode, BackColor = Color.Black, Spacing = 2 };
+        var led = new T { Size = new Size(w, h), Mode = mode, BackColor = Color.Black, Spacing = 2 };
         led.Styles.Create("Style1", "[none]", "[none]", Color.Red, Color.Blue, LEDShapeStyle.Rectangle);
         led.NumLeds = n;
         return led;
@@ -205,9 +207,9 @@ public class LEDTests
     [Fact]
     public void Keys_and_the_wheel_raise_one_Change_a_step_and_a_press_before_the_start_toggles_nothing()
     {
-        var led = new Driven { Size = new Size(160, 20), BackColor = Color.Black, KeyboardControl = true, MouseControl = true };
-        led.Styles.Create("Style1", "[none]", "[none]", Color.Red, Color.Blue, LEDShapeStyle.Rectangle);
-        led.NumLeds = 8;
+        var led = Make<Driven>(8, 160, 20);
+        led.KeyboardControl = true;
+        led.MouseControl = true;
         int changes = 0;
         led.Change += delegate { changes++; };
         led.Key(Keys.Right);
